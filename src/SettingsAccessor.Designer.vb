@@ -1,0 +1,8 @@
+<Global.Microsoft.VisualBasic.HideModuleNameAttribute(),
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
+Friend Module SettingsAccessor
+
+    Friend Function GetSettings() As My.MySettings
+        Return My.MySettings.Default
+    End Function
+End Module

@@ -7,6 +7,16 @@ Imports System.Security.Cryptography
 Partial Public NotInheritable Class ActivationChecker
 
     ''' <summary>
+    ''' チェック結果の種類
+    ''' </summary>
+    Public Enum LicenseCheckResult
+        NO_ERROR
+        SKIP
+        NO_LICENSE
+        ILLEGAL_STATE
+    End Enum
+
+    ''' <summary>
     ''' チェック結果
     ''' </summary>
     Private _checkResult As LicenseCheckResult

@@ -11,8 +11,8 @@ Public NotInheritable Class EqualizerEffectForm
 
         Dim eqListData As List(Of EqualizerFileModel) = EqualizerLoader.GetEqualizerFiles()
         With Me.PresetComboBox
-            .DisplayMember = "Text"
-            .ValueMember = "Value"
+            .DisplayMember = "Title"
+            .ValueMember = "FilePath"
             .DataSource = eqListData
         End With
 

@@ -7,6 +7,18 @@ Imports SpecialController.Model.Effect
 Partial Public NotInheritable Class MainForm
     Private Const WM_COPYDATA As Integer = &H4A
 
+    Private Enum DropResult
+        None
+        Library
+        MusicFiles
+    End Enum
+
+    Private Enum PlayStatus
+        Playing
+        Paused
+        Stopped
+    End Enum
+
     Private activation As ActivationChecker
     Private WithEvents PlayerTimer As PausableTimer
     Private pauseRequested As Boolean
@@ -34,11 +46,11 @@ Partial Public NotInheritable Class MainForm
         Me.ToolsPlayItem.Image = ShellIconHelper.GetStockIcon().ToBitmap()
 
         'リピート再生をユーザー設定の RepeatPlay と同期
-        If Not Me.activation.GetActivation() = ActivationChecker.ActivationState.Trial Then
+        If Not Me.activation.GetActivation() = ActivationChecker.LicenseCheckResult.NO_LICENSE Then
             Me.AutoPlayItem.Checked = SettingsAccessor.GetSettings().RepeatPlay
         End If
 
-        If Me.activation.GetActivation() = ActivationChecker.ActivationState.Trial Then
+        If Me.activation.GetActivation() = ActivationChecker.LicenseCheckResult.NO_LICENSE Then
             Me.ToolsPlayItem.Visible = False
             Me.AutoPlayItem.Enabled = False
         End If
@@ -55,7 +67,7 @@ Partial Public NotInheritable Class MainForm
         ' The save prompt uses the same limit as SaveLibrary: registered, or trial with at most 10
         ' effects. It is not offered when the save would be refused. Other activation states get
         ' no prompt.
-        If Me.activation.GetActivation() = ActivationChecker.ActivationState.Registered OrElse (Me.activation.GetActivation() = ActivationChecker.ActivationState.Trial AndAlso Me.GetEffectCount() <= 10) Then
+        If Me.activation.GetActivation() = ActivationChecker.LicenseCheckResult.NO_ERROR OrElse (Me.activation.GetActivation() = ActivationChecker.LicenseCheckResult.NO_LICENSE AndAlso Me.GetEffectCount() <= 10) Then
             If DataModelStore.IsModified() AndAlso MessageBox.Show(StringResolver.ResolveString(-45389806), StringResolver.ResolveString(-45389763), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 SaveLibrary()
             End If
@@ -89,17 +101,17 @@ Partial Public NotInheritable Class MainForm
 
     Private Sub UpdateActivationLabel()
         Select Case Me.activation.GetActivation()
-            Case ActivationChecker.ActivationState.Invalid
+            Case ActivationChecker.LicenseCheckResult.ILLEGAL_STATE
                 Dim changeFont As New System.Drawing.Font(Me.StatusTimeLabel.Font, FontStyle.Bold)
                 Me.StatusTimeLabel.Font = changeFont
                 Me.StatusTimeLabel.Image = LocalizedResources.GetBitmap06()
                 Me.StatusTimeLabel.Text = Me.activation.GetStatusMessage()
                 Me.StatusTimeLabel.ForeColor = System.Drawing.Color.Red
-            Case ActivationChecker.ActivationState.Registered
+            Case ActivationChecker.LicenseCheckResult.NO_ERROR
                 Me.StatusTimeLabel.Image = LocalizedResources.GetBitmap12()
                 Me.StatusTimeLabel.Text = Me.activation.GetStatusMessage()
                 Me.StatusTimeLabel.ForeColor = System.Drawing.SystemColors.ControlText
-            Case ActivationChecker.ActivationState.Trial
+            Case ActivationChecker.LicenseCheckResult.NO_LICENSE
                 Me.StatusTimeLabel.Image = LocalizedResources.GetBitmap07()
                 Me.StatusTimeLabel.Text = Me.activation.GetStatusMessage()
                 Me.StatusTimeLabel.ForeColor = System.Drawing.SystemColors.ControlText
@@ -193,13 +205,13 @@ Partial Public NotInheritable Class MainForm
 
 #Region "ライブラリ保存"
     Private Sub SaveLibrary()
-        If Me.activation.GetActivation() = ActivationChecker.ActivationState.Trial Then
+        If Me.activation.GetActivation() = ActivationChecker.LicenseCheckResult.NO_LICENSE Then
             ' Trial mode allows saving up to 10 effects. At 11 the save is refused.
             If Me.GetEffectCount() > 10 Then
                 MessageBox.Show(StringResolver.ResolveString(-45389669), StringResolver.ResolveString(-45384949), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End If
-        ElseIf Not Me.activation.GetActivation() = ActivationChecker.ActivationState.Registered Then
+        ElseIf Not Me.activation.GetActivation() = ActivationChecker.LicenseCheckResult.NO_ERROR Then
             MessageBox.Show(StringResolver.ResolveString(-45389602), StringResolver.ResolveString(-45384949), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
@@ -440,7 +452,7 @@ Partial Public NotInheritable Class MainForm
 
     Private Async Sub StartPlayback(ByVal index As Integer)
         Dim model As DataModel = DataModelStore.GetModel()
-        Using progress As New ProgressForm()
+        Using progress As New ProgressForm("プレーヤーに曲を送っています", False)
             progress.Show(Me)
             Dim setProgressHandler As New SetProgressDelegate(AddressOf SetProgress)
             ' The loop runs off the UI thread, so progress updates go through Invoke. PlayIndex

@@ -26,10 +26,10 @@ Partial Public NotInheritable Class NativeMethods
     End Function
 
     ''' <summary>
-    ''' AsAny lets a StringBuilder receive the bytes read as text.
+    ''' The StringBuilder receives the bytes read as ANSI text.
     ''' </summary>
     <DllImport("kernel32.dll", EntryPoint:="ReadProcessMemory", SetLastError:=True)>
-    Public Shared Function ReadProcessMemory(hProcess As IntPtr, lpBaseAddress As IntPtr, <Out(), MarshalAs(UnmanagedType.AsAny)> lpBuffer As Object, dwSize As Integer, ByRef lpNumberOfBytesRead As Integer) As Boolean
+    Public Shared Function ReadProcessMemory(hProcess As IntPtr, lpBaseAddress As IntPtr, <Out()> lpBuffer As System.Text.StringBuilder, dwSize As Integer, ByRef lpNumberOfBytesRead As Integer) As Boolean
     End Function
 
     ''' <summary>
@@ -68,6 +68,11 @@ Partial Public NotInheritable Class NativeMethods
         Public Size As Integer
         Public Text As String
     End Structure
+
+    Public Enum MemoryFreeType
+        Decommit = &H4000
+        Release = &H8000
+    End Enum
 
     Public Structure MemoryRegionInfo
         Public BaseAddress As IntPtr

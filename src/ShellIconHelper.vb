@@ -46,6 +46,16 @@ Partial Public NotInheritable Class ShellIconHelper
         End If
     End Function
 
+    Private Enum SHSTOCKICONID As UInteger
+        SIID_SHIELD = 77
+    End Enum
+
+    <Flags()>
+    Private Enum SHGSI As UInteger
+        SHGSI_ICON = &H100
+        SHGSI_SMALLICON = &H1
+    End Enum
+
     ''' <summary>
     ''' The sequential Unicode layout must match the native SHSTOCKICONINFO. Size is filled from
     ''' Marshal.SizeOf of this structure, so any field change alters what the call receives.

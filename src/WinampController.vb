@@ -16,6 +16,26 @@ Partial Public NotInheritable Class WinampController
         not_playing = &H0
     End Enum
 
+    ''' <summary>
+    ''' Positions in the player's equalizer for command 128: the ten bands, the pre-amp, on/off
+    ''' and auto-load.
+    ''' </summary>
+    Public Enum EqualizerBand
+        eq70Hz = 0
+        eq180Hz = 1
+        eq320Hz = 2
+        eq600Hz = 3
+        eq1kHz = 4
+        eq3kHz = 5
+        eq6kHz = 6
+        eq12kHz = 7
+        eq14kHz = 8
+        eq16kHz = 9
+        PreAmp = 10
+        Gain = 11
+        AutoLoad = 12
+    End Enum
+
 #End Region
 
     Private _WinampProcess As WinampProcess

@@ -475,6 +475,19 @@ Partial Public NotInheritable Class MainForm
                                Thread.Sleep(750)
                            End Sub)
         End Using
+
+        ' GetNextPlay advances before reading, so the first entry played is the one at index.
+        model.MemorySeqNo = index - 1
+        Me.currentMusic = Nothing
+        Me.currentEffect = Nothing
+        Me.pauseRequested = False
+        Me.stopRequested = False
+        Me.PlayListGrid.Enabled = False
+        If Me.PlayerTimer Is Nothing Then
+            Me.PlayerTimer = New PausableTimer(300, 300)
+        Else
+            Me.PlayerTimer.Start()
+        End If
     End Sub
 
     Private Sub SetProgress(ByVal progress As ProgressForm, ByVal value As Integer)

@@ -15,7 +15,7 @@ start_player() {
     umount "$exe" 2>/dev/null || true
     rm -f "$PLAYER_STUB_SOCKET"
     # The subshell waits on the player, so a player that ends is reaped and seen as exited.
-    ( "$exe" "$PLAYER_STUB_SOCKET" >> "$PLAYER_STUB_LOG" 2>&1 & wait ) &
+    ( "$exe" "$PLAYER_STUB_SOCKET" >> "$PLAYER_STUB_LOG" 2>&1 & wait ) > /dev/null 2>&1 &
     for _ in $(seq 50); do [ -S "$PLAYER_STUB_SOCKET" ] && break; sleep 0.1; done
     mount --bind "$out/version.dll" "$exe"
 }

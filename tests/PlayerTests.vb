@@ -1,0 +1,72 @@
+''' <summary>
+''' Attaching to the player, asking it about files, the import dialog built on that, and noticing
+''' that the player has gone. Run beside the player stand-in (stubs/run.sh).
+''' </summary>
+Public Class PlayerTests
+
+    <Fact>
+    Public Sub AttachesToRunningPlayerOfSupportedVersion()
+        Dim controller As New WinampController()
+        Assert.False(controller.IsProcessExited())
+        Assert.Equal(WinampController.PlaybackState.not_playing, controller.GetNowPlaying().GetMode())
+    End Sub
+
+    <Fact>
+    Public Sub FileInfoGivesTitleAndLengthFromThePlayer()
+        Dim info As NamedValue = New WinampController().QueryFileInfo(MakeWav("gamma", 2))
+        Assert.Equal("gamma", info.GetDescription())
+        Assert.Equal(2, info.GetPriority())
+    End Sub
+
+    <Fact>
+    Public Sub ImportRegistersFilesExpandsPlaylistsAndRemoves()
+        Dim model As DataModel = NewLibrary()
+        Dim alpha As String = MakeWav("alpha", 2)
+        MakeWav("beta", 3)
+        Dim playlist As String = IO.Path.Combine(IO.Path.GetDirectoryName(alpha), "list.mot")
+        File.WriteAllLines(playlist, {"#EXTM3U8", "#EXTINF:3,beta", "beta.wav", "#EXTINF:2,alpha", alpha})
+        Dim controller As New WinampController()
+
+        Dim chosen As List(Of MusicFileModel)
+        Using import As New MusicImportForm(controller)
+            import.SelectedPaths = {alpha, playlist}
+            import.Show()
+            ' alpha is listed twice but registered once.
+            Assert.Equal({"alpha|00:02", "beta|00:03"}, model.MusicFile.Select(Function(f) f.ArtistAndTitle & "|" & TimeFormatter.FormatSeconds(f.MusicLength)).ToArray())
+            Assert.Equal("00:03", import.TrackGrid.Rows(1).Cells(1).Value)
+            import.TrackGrid.ClearSelection()
+            import.TrackGrid.Rows(1).Selected = True
+            import.ConfirmButton.PerformClick()
+            chosen = import.SelectedFiles
+        End Using
+        Assert.Equal("beta", chosen.Single().ArtistAndTitle)
+
+        ' A registered file that the play sequence uses is removed from both, after confirmation.
+        Dim item As MusicFileItemModel = AddTrack(model, "/music/other.wav", 1)
+        item.MusicGuid = model.MusicFile(0).MusicGuid
+        Using import As New MusicImportForm(controller)
+            import.Show()
+            import.TrackGrid.ClearSelection()
+            import.TrackGrid.Rows(0).Selected = True
+            Dim asked As List(Of String) = Answering(DialogResult.Yes, Sub() import.RemoveButton.PerformClick())
+            Assert.Equal(2, asked.Count)
+        End Using
+        Assert.Equal({"beta", "other"}, model.MusicFile.Select(Function(f) f.ArtistAndTitle).ToArray())
+        Assert.Empty(model.PlaySequence)
+    End Sub
+
+    <Fact>
+    Public Sub PlayerExitIsReported()
+        Dim controller As New WinampController()
+        Try
+            Process.GetProcessesByName("PotPlayerMini")(0).Kill()
+            Assert.True(WaitFor(Function() controller.IsProcessExited()))
+            Assert.Throws(Of ProcessNotRunningException)(Function() controller.GetNowPlaying())
+            Assert.Throws(Of ProcessNotRunningException)(Function() controller.QueryFileInfo(MakeWav("delta", 1)))
+        Finally
+            Process.Start("bash", Environment.GetEnvironmentVariable("PLAYER_STUB_RUN") & " --player").WaitForExit()
+        End Try
+        Assert.False(New WinampController().IsProcessExited())
+    End Sub
+
+End Class

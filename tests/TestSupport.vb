@@ -45,6 +45,18 @@ Friend Module TestSupport
         Return effect
     End Function
 
+    ''' <summary>
+    ''' EqualizerLoader reads the Process folder beside the running executable, which in a test run
+    ''' is the test host's; the build puts the presets beside the tests.
+    ''' </summary>
+    Friend Sub CopyPresetsBesideHost()
+        Dim target As String = IO.Path.Combine(Application.StartupPath, "Process")
+        IO.Directory.CreateDirectory(target)
+        For Each preset As String In IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Process"))
+            File.Copy(preset, IO.Path.Combine(target, IO.Path.GetFileName(preset)), True)
+        Next
+    End Sub
+
     ''' <summary>Pumps the message loop until the condition holds; False when the time runs out.</summary>
     Friend Function WaitFor(condition As Func(Of Boolean), Optional seconds As Double = 15) As Boolean
         Dim limit As DateTime = DateTime.Now.AddSeconds(seconds)

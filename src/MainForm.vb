@@ -260,6 +260,9 @@ Partial Public NotInheritable Class MainForm
         ' past the top and still within the new row count.
         Dim scrollRowIndex As Integer = Me.PlayListGrid.FirstDisplayedScrollingRowIndex
         Me.PlayListGrid.Rows.Clear()
+        ' Mono selects the first row before its values are set, so selection changes are handled
+        ' once the rows are complete.
+        RemoveHandler Me.PlayListGrid.SelectionChanged, AddressOf PlayListGrid_SelectionChanged
 
         Dim sequence As List(Of MusicItemBase) = DataModelStore.GetModel().PlaySequence
         For i As Integer = 0 To sequence.Count - 1
@@ -313,6 +316,8 @@ Partial Public NotInheritable Class MainForm
         If scrollRowIndex > 0 AndAlso Me.PlayListGrid.Rows.Count > scrollRowIndex Then
             Me.PlayListGrid.FirstDisplayedScrollingRowIndex = scrollRowIndex
         End If
+        AddHandler Me.PlayListGrid.SelectionChanged, AddressOf PlayListGrid_SelectionChanged
+        UpdateControls()
     End Sub
 #End Region
 

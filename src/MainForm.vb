@@ -599,7 +599,9 @@ Partial Public NotInheritable Class MainForm
                 Me.PlayerTimer.Stop()
                 MessageBox.Show(StringResolver.ResolveString(-45384893), StringResolver.ResolveString(-45386850), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim exitHandler As New ShowErrorDelegate(AddressOf ExitApplication)
-                Me.Invoke(exitHandler)
+                ' Not waited for: under Mono, Application.Exit disposes the form at once, and that
+                ' takes the lock this tick holds.
+                Me.BeginInvoke(exitHandler)
             End Try
         End SyncLock
     End Sub

@@ -218,6 +218,8 @@ Public NotInheritable Class DataModelStore
                 ' The baseline is refreshed only after Serialize succeeds, so after a failed save
                 ' the data still counts as modified.
                 DataModelStore.LoadDataAttribute = PlaylistHasher.ComputeListHash(DataModelStore._currentData)
+                ' The held model is now the data at this path, so the next GetModel returns it.
+                DataModelStore._currentData.FilePath = GetFilePath()
                 fs.Close()
             End Using
 

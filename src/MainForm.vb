@@ -27,6 +27,7 @@ Partial Public NotInheritable Class MainForm
     Private currentEffect As EffectBaseModel
     Private currentMusic As MusicFileItemModel
     Private tickCount As Long
+    Private playerExitReported As Boolean
     ''' <summary>
     ''' Dropped files with these extensions are accepted as music drops alongside the configured
     ''' music extensions.
@@ -457,7 +458,7 @@ Partial Public NotInheritable Class MainForm
 
     Private Async Sub StartPlayback(ByVal index As Integer)
         Dim model As DataModel = DataModelStore.GetModel()
-        Using progress As New ProgressForm("プレーヤーに曲を送っています", False)
+        Using progress As New ProgressForm(String.Empty, False)
             progress.Show(Me)
             Dim setProgressHandler As New SetProgressDelegate(AddressOf SetProgress)
             ' The loop runs off the UI thread, so progress updates go through Invoke. PlayIndex
@@ -503,6 +504,8 @@ Partial Public NotInheritable Class MainForm
         ' The lock keeps one tick from running while another is still driving the player and the
         ' grid.
         SyncLock Me
+            ' Ticks queued behind the lock while the player's exit was reported do nothing.
+            If Me.playerExitReported Then Return
             Try
                 Dim status As SequenceEntry = Me.controller.GetNowPlaying()
                 Dim updateRow As New UpdateRowDelegate(AddressOf ScrollToRow)
@@ -597,6 +600,7 @@ Partial Public NotInheritable Class MainForm
                 ' The timer is stopped first so no further tick calls into the player process that
                 ' is gone.
                 Me.PlayerTimer.Stop()
+                Me.playerExitReported = True
                 MessageBox.Show(StringResolver.ResolveString(-45384893), StringResolver.ResolveString(-45386850), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim exitHandler As New ShowErrorDelegate(AddressOf ExitApplication)
                 ' Not waited for: under Mono, Application.Exit disposes the form at once, and that

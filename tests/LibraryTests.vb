@@ -30,6 +30,15 @@ Public Class LibraryTests
     End Sub
 
     <Fact>
+    Public Sub ModelSavedUnderANewPathStaysTheHeldModel()
+        Dim model As DataModel = NewLibrary()
+        AddTrack(model, "/music/a.wav", 10)
+        DataModelStore.SetFilePath(IO.Path.GetTempFileName())
+        DataModelStore.SaveModel()
+        Assert.Same(model, DataModelStore.GetModel())
+    End Sub
+
+    <Fact>
     Public Sub SavedLibraryOpensWithEveryEffectKind()
         Dim path As String = SavedLibrary()
         Assert.False(DataModelStore.IsModified())

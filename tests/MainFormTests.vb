@@ -125,4 +125,25 @@ Public Class MainFormTests
         Assert.Equal({"equalizer 12 = 0", "seek 2000", "end of entry 2", "list position 2", "play 3 three", "end of entry 3"}, log.Skip(18).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub PlayerExitDuringPlaybackIsReportedOnceAndEndsTheProgram()
+        AddTrack(NewLibrary(), MakeWav("long", 30), 30)
+        Dim form As MainForm = OpenWindow(SaveAs("exit"))
+        Try
+            form.PlayIndex(0)
+            Assert.True(WaitFor(Function() Not form.PlayListGrid.Enabled))
+            Dim boxes As List(Of String) = Answering(DialogResult.OK, Sub()
+                                                                          ' Ticks queue behind the form's lock, as they do while the box waits for the user.
+                                                                          SyncLock form
+                                                                              Process.GetProcessesByName("PotPlayerMini")(0).Kill()
+                                                                              Threading.Thread.Sleep(1500)
+                                                                          End SyncLock
+                                                                          Assert.True(WaitFor(Function() form.IsDisposed))
+                                                                      End Sub)
+            Assert.Equal({"MessageBoxForm"}, boxes)
+        Finally
+            Process.Start("bash", Environment.GetEnvironmentVariable("PLAYER_STUB_RUN") & " --player").WaitForExit()
+        End Try
+    End Sub
+
 End Class

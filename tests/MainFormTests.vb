@@ -142,7 +142,7 @@ Public Class MainFormTests
                                                                       End Sub)
             Assert.Equal({"MessageBoxForm"}, boxes)
         Finally
-            Process.Start("bash", Environment.GetEnvironmentVariable("PLAYER_STUB_RUN") & " --player").WaitForExit()
+            RestartPlayer()
         End Try
     End Sub
 

@@ -64,7 +64,7 @@ Public Class PlayerTests
             Assert.Throws(Of ProcessNotRunningException)(Function() controller.GetNowPlaying())
             Assert.Throws(Of ProcessNotRunningException)(Function() controller.QueryFileInfo(MakeWav("delta", 1)))
         Finally
-            Process.Start("bash", Environment.GetEnvironmentVariable("PLAYER_STUB_RUN") & " --player").WaitForExit()
+            RestartPlayer()
         End Try
         Assert.False(New WinampController().IsProcessExited())
     End Sub

@@ -89,6 +89,11 @@ Friend Module TestSupport
         Return seen
     End Function
 
+    ''' <summary>Starts the player stand-in again after a test has ended it.</summary>
+    Friend Sub RestartPlayer()
+        Process.Start("bash", Environment.GetEnvironmentVariable("PLAYER_STUB_RUN") & " --player").WaitForExit()
+    End Sub
+
     ''' <summary>The lines the player stand-in has printed so far.</summary>
     Friend Function PlayerLog() As String()
         Using reader As New StreamReader(New FileStream(Environment.GetEnvironmentVariable("PLAYER_STUB_LOG"), FileMode.Open, FileAccess.Read, FileShare.ReadWrite))

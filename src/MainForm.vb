@@ -61,6 +61,7 @@ Partial Public NotInheritable Class MainForm
         UpdateActivationLabel()
         SetStatusText(String.Empty)
         SetProgressText(String.Empty)
+        UpdateControls()
         InitializePlayer()
     End Sub
 

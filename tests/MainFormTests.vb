@@ -41,6 +41,19 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub EmptyLibraryOpensWithOnlyPlayAndNoRowControlsEnabled()
+        NewLibrary()
+        Dim form As New MainForm()
+        form.Show()
+        Try
+            Assert.True(form.ToolButtonOne.Enabled)
+            Assert.False(form.ToolButtonTwo.Enabled Or form.ToolButtonThree.Enabled Or form.MoveUpButton.Enabled Or form.UndoButton.Enabled Or form.AddFolderItem.Enabled)
+        Finally
+            CloseWindow(form)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TrialRefusesEmptyLibraryAndMoreThanTenEffects()
         Dim model As DataModel = NewLibrary()
         Dim form As New MainForm()

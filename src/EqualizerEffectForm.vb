@@ -86,7 +86,8 @@ Public NotInheritable Class EqualizerEffectForm
 
     Private Sub PresetSelectButton_Click(sender As System.Object, e As System.EventArgs) Handles LoadPresetButton.Click
 
-        ' With an empty preset list SelectedValue is Nothing, and ToString throws.
+        ' With an empty preset list SelectedValue is Nothing, and there is nothing to load.
+        If Me.PresetComboBox.SelectedValue Is Nothing Then Return
         Dim select_value As String = Me.PresetComboBox.SelectedValue.ToString
         Dim eqModel As EqualizerDataModel = EqualizerLoader.LoadEqualizerData(select_value)
         ' Preset values go onto the sliders without ConvertEqData, and the pre-amp slider is left

@@ -19,7 +19,8 @@ Public NotInheritable Class EqualizerLoader
         Dim directoryPath As String = Path.Combine(Application.StartupPath, "Process")
 
         ' Only the top level of the Process folder next to the executable is scanned, and a
-        ' missing folder throws DirectoryNotFoundException.
+        ' missing folder gives an empty list.
+        If Not Directory.Exists(directoryPath) Then Return processList
         Dim fileList As String() = Directory.GetFiles(directoryPath)
         For Each fileName As String In fileList
             ' The comparison is case-sensitive, so a file ending in ".XML" is not listed.

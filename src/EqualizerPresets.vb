@@ -10,8 +10,8 @@ Public NotInheritable Class EqualizerPresets
         ' same preset.
         Dim rnd As New Random()
 
-        ' Next(Count) returns 0 to Count - 1. With no preset files it returns 0, and the list has
-        ' no element at that index.
+        ' Next(Count) returns 0 to Count - 1. With no preset files nothing is sent.
+        If equalizerNameList.Count = 0 Then Return String.Empty
         rndName = equalizerNameList((rnd.Next(equalizerNameList.Count))).FilePath
         data = EqualizerLoader.LoadEqualizerData(rndName)
 

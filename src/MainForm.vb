@@ -674,6 +674,7 @@ Partial Public NotInheritable Class MainForm
                     Me.ShuffleItem.Enabled = True
                 End If
             Else
+                Me.AddFolderItem.Enabled = False
                 Dim effect As EffectBaseModel = CType(selected, EffectBaseModel)
                 Dim musicItem As MusicFileItemModel = model.GetMusicFileFromUniqId(effect.MusicFileItemModelUniqId)
                 Dim effectIndex As Integer = musicItem.GetEffectItemIndex(effect)
@@ -834,6 +835,7 @@ Partial Public NotInheritable Class MainForm
                 sequence.Add(musicItem)
             Else
                 sequence.Insert(index, musicItem)
+                index += 1
             End If
         Next
     End Sub

@@ -324,7 +324,8 @@ Public NotInheritable Class MusicImportForm
         Dim SearchRows As List(Of MusicFileModel) = New List(Of MusicFileModel)
 
         ' 選択されているものを羅列していく
-        For Each Data As DataGridViewRow In Me.TrackGrid.SelectedRows
+        ' SelectedRows lists the last selected row first, so the rows are taken in the grid's order.
+        For Each Data As DataGridViewRow In Me.TrackGrid.SelectedRows.Cast(Of DataGridViewRow)().OrderBy(Function(r) r.Index)
 
             Dim GetGuid As String = Data.Cells(GuidColumn.Name).Value.ToString()
             Dim ConvFile As MusicFileModel = DataList.MusicFile.Item(GetGuid)

@@ -7,7 +7,7 @@ Public NotInheritable Class NativeInterop
    ''' Mirrors the Win32 COPYDATASTRUCT used with WM_COPYDATA; field order must stay.
    ''' </summary>
    Public Structure COPYDATASTRUCT
-      Public dwData As Integer
+      Public dwData As IntPtr
       Public cbData As Integer
       Public lpData As String
    End Structure

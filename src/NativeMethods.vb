@@ -64,7 +64,7 @@ Partial Public NotInheritable Class NativeMethods
     End Structure
 
     Public Structure CommandMessage
-        Public [Type] As Integer
+        Public [Type] As IntPtr
         Public Size As Integer
         Public Text As String
     End Structure

@@ -12,7 +12,7 @@ Public NotInheritable Class PauseEffectDialog
     Private Sub Form__Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim EFF = CType(Me._effectModel, PauseEffectModel)
 
-        Me.StopLengthNumeric.Maximum = EFF.GetParent().GetMusicFileModel().MusicLength * 1000
+        Me.StopLengthNumeric.Maximum = EFF.GetParent().GetMusicFileModel().MusicLength
 
         ' StopLength is held in milliseconds and shown in seconds. Math.Max lifts anything under
         ' the one-second minimum instead of failing, e.g. 500 ms shows as 1.

@@ -7,8 +7,8 @@ Public NotInheritable Class PlaylistReader
         Try
             Dim ret As New List(Of TrackInfo)
             Dim lines() As String = Nothing
-            ' Lowering the path makes the extension test ignore case, e.g. List.M3U8 matches.
-            If ".m3u8".Equals(System.IO.Path.GetExtension(filePath.ToLower())) Then
+            ' Lowering the path makes the extension test ignore case, e.g. List.M3U matches.
+            If ".m3u".Equals(System.IO.Path.GetExtension(filePath.ToLower())) Then
                 lines = IO.File.ReadAllLines(filePath, System.Text.Encoding.GetEncoding("Shift_JIS"))
             Else
                 lines = IO.File.ReadAllLines(filePath, System.Text.Encoding.UTF8)

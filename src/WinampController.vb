@@ -132,7 +132,7 @@ Partial Public NotInheritable Class WinampController
     ''' </summary>
     Public Function GetNowPlaying() As SequenceEntry
         Dim Index As Integer = GetMovieIndex()
-        Dim Name As String = GetMovieName(Index)
+        Dim Name As String = GetMovieName(Index - 1)
         Dim Status As PlaybackState = GetCurrentPlayStatus()
         Dim TotalTime As Integer = GetMovieTotalTime()
         Dim Entry As New SequenceEntry()

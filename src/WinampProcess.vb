@@ -32,10 +32,10 @@ Public NotInheritable Class WinampProcess
             Dim RegistryValueCount As Integer
             Dim RegistryValueNames As String() = RegistryKey.GetValueNames()
             For RegistryValueCount = 0 To RegistryValueNames.Length - 1
-                RegistryValueName = RegistryValueNames(RegistryValueCount)
-                ' Every value name in the key must end with the lowercase executable name. The
-                ' first name that does not aborts the launch.
-                If RegistryValueName.EndsWith("potplayermini.exe") Then
+                RegistryValueName = CStr(RegistryKey.GetValue(RegistryValueNames(RegistryValueCount)))
+                ' Every value in the key must hold a path ending with the executable name, in any
+                ' case. The first value that does not aborts the launch.
+                If RegistryValueName.EndsWith("potplayermini.exe", StringComparison.OrdinalIgnoreCase) Then
                     If File.Exists(RegistryValueName) Then
                         Me._COProcess = System.Diagnostics.Process.Start(RegistryValueName)
                         ' Messages need a window handle, so this polls in 100 ms steps until one
@@ -53,6 +53,7 @@ Public NotInheritable Class WinampProcess
                 Throw New ProcessLaunchException("プレーヤーの起動に失敗しました")
             End If
         End If
+        Me._COProcess.EnableRaisingEvents = True
         Me._PlayerVersion = New VersionValue(Me._COProcess.MainModule.FileVersionInfo.FileMajorPart, Me._COProcess.MainModule.FileVersionInfo.FileMinorPart, Me._COProcess.MainModule.FileVersionInfo.FileBuildPart)
         ' Any version whose value is below 5.66 is rejected.
         If (Me._PlayerVersion.GetValue() < 5.66F) Then

@@ -12,13 +12,10 @@ intptr_t SendMessage(void *hwnd, uint32_t msg, intptr_t wparam, intptr_t lparam)
 {
     (void)hwnd;
     if (msg == 74) {
-        /* WM_COPYDATA: lParam points at a CommandMessage { int Type; int Size; char *Text; } */
-        const char *base = (const char *)lparam;
-        int32_t type;
-        const char *text;
-        memcpy(&type, base, 4);
-        memcpy(&text, base + 8, sizeof text);
-        return stub_call(OP_SEND, msg, 0, type, 0, text, text ? (uint32_t)strlen(text) + 1 : 0, NULL, 0, NULL);
+        /* WM_COPYDATA: lParam points at a COPYDATASTRUCT, here NativeMethods.CommandMessage */
+        const struct { uintptr_t type; uint32_t size; const char *text; } *data = (const void *)lparam;
+        const char *text = data->text;
+        return stub_call(OP_SEND, msg, 0, (int64_t)data->type, 0, text, text ? (uint32_t)strlen(text) + 1 : 0, NULL, 0, NULL);
     }
     if (msg == 1024 && (int32_t)lparam == 291)
         return stub_call(OP_SEND, msg, (int64_t)wparam, 291, 0, NULL, 0, NULL, 0, NULL);

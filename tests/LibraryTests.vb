@@ -98,4 +98,13 @@ Public Class LibraryTests
         Assert.Throws(Of AppException)(Function() PlaylistReader.ReadPlaylist(path))
     End Sub
 
+    <Fact>
+    Public Sub M3u8PlaylistIsReadAsUtf8()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "sc-tests", "list.m3u8")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
+        File.WriteAllLines(path, {"#EXTM3U8", "#EXTINF:3,Café ソング", "/music/Café.wav"}, New Text.UTF8Encoding(False))
+        Dim track As TrackInfo = PlaylistReader.ReadPlaylist(path).Single()
+        Assert.Equal({"Café ソング", "/music/Café.wav"}, {track.GetTitle(), track.GetNote()})
+    End Sub
+
 End Class

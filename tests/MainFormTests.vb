@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' The main window in the trial state: saving, moving and removing rows, and playback, run beside
@@ -93,7 +94,9 @@ Public Class MainFormTests
             form.MoveDownButton.PerformClick()
             Assert.Equal({"b", "a", "c"}, model.PlaySequence.Select(Function(i) CType(i, MusicFileItemModel).GetArtistAndTitle()).ToArray())
 
+            ' Files are inserted before a selected track only; an effect row is no place to insert.
             SelectRow(form, first.EffectItem(0))
+            Assert.False(form.AddFolderItem.Enabled)
             form.MoveDownButton.PerformClick()
             Assert.Equal({GetType(VolumeEffectModel), GetType(PauseEffectModel)}, first.EffectItem.Select(Function(e) e.GetType()).ToArray())
             Assert.False(form.MoveDownButton.Enabled)
@@ -106,7 +109,37 @@ Public Class MainFormTests
             Answering(DialogResult.OK, Sub() form.UndoButton.PerformClick())
             Assert.Equal({"b", "c"}, model.PlaySequence.Select(Function(i) CType(i, MusicFileItemModel).GetArtistAndTitle()).ToArray())
             Assert.Equal(2, form.PlayListGrid.Rows.Count)
+
+            SelectRow(form, model.PlaySequence(1))
+            Run(form, "AddMusicFiles", model.MusicFile.Take(2).ToList(), False)
+            Assert.Equal({"b", "a", "b", "c"}, model.PlaySequence.Select(Function(i) CType(i, MusicFileItemModel).GetArtistAndTitle()).ToArray())
         Finally
+            CloseWindow(form)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LibrarySentWithCopyDataIsOpened()
+        AddTrack(NewLibrary(), "/music/a.wav", 10)
+        Dim path As String = SaveAs("sent")
+        NewLibrary()
+        Dim form As New MainForm()
+        form.Show()
+        ' A sender's COPYDATASTRUCT: pointer-sized dwData, the byte count, and the pointer to the path.
+        Dim data As IntPtr = Marshal.AllocHGlobal(3 * IntPtr.Size)
+        Dim text As IntPtr = Marshal.StringToHGlobalAnsi(path)
+        Try
+            Marshal.WriteIntPtr(data, 0, IntPtr.Zero)
+            Marshal.WriteIntPtr(data, IntPtr.Size, IntPtr.Zero)
+            Marshal.WriteInt32(data, IntPtr.Size, path.Length + 1)
+            Marshal.WriteIntPtr(data, 2 * IntPtr.Size, text)
+            Dim args As Object() = {Message.Create(form.Handle, &H4A, IntPtr.Zero, data)}
+            Answering(DialogResult.OK, Sub() Run(form, "WndProc", args))
+            Assert.Equal(path, DataModelStore.GetFilePath())
+            Assert.Equal(1, form.PlayListGrid.Rows.Count)
+        Finally
+            Marshal.FreeHGlobal(text)
+            Marshal.FreeHGlobal(data)
             CloseWindow(form)
         End Try
     End Sub

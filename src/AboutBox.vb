@@ -5,16 +5,16 @@ Partial Public NotInheritable Class AboutBox
     End Sub
 
     Private Sub AboutBox_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim _Title As String
+        Dim title As String
         ' An empty title falls back to the assembly file name without its extension.
-        If Not InstanceCaches.GetSecondForm().Info.Title = String.Empty _
-            Then _Title = InstanceCaches.GetSecondForm().Info.Title _
-            Else _Title = System.IO.Path.GetFileNameWithoutExtension(InstanceCaches.GetSecondForm().Info.AssemblyName)
-        Me.Text = String.Format("{0} バージョン情報", _Title)
-        Me.TitleLabel.Text = InstanceCaches.GetSecondForm().Info.ProductName
-        Me.VersionLabel.Text = String.Format("バージョン {0}", InstanceCaches.GetSecondForm().Info.Version.ToString)
-        Me.CopyrightLabel.Text = InstanceCaches.GetSecondForm().Info.Copyright
-        Me.DescriptionBox.Text = InstanceCaches.GetSecondForm().Info.Description
+        If Not My.Application.Info.Title = String.Empty _
+            Then title = My.Application.Info.Title _
+            Else title = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
+        Me.Text = String.Format("{0} バージョン情報", title)
+        Me.TitleLabel.Text = My.Application.Info.ProductName
+        Me.VersionLabel.Text = String.Format("バージョン {0}", My.Application.Info.Version.ToString)
+        Me.CopyrightLabel.Text = My.Application.Info.Copyright
+        Me.DescriptionBox.Text = My.Application.Info.Description
     End Sub
 
     ''' <summary>

@@ -1,4 +1,3 @@
-Imports SpecialController.Util
 Imports System.Xml.Serialization
 
 

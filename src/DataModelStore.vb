@@ -1,6 +1,5 @@
 Imports System.Xml.Serialization
 Imports System.IO
-Imports SpecialController.Util
 
 ''' <summary>
 ''' データファイルのマネージャ

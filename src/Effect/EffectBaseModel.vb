@@ -1,6 +1,4 @@
 Imports System.Xml.Serialization
-Imports SpecialController.Util
-Imports SpecialController.Logic
 
 Namespace Effect
 

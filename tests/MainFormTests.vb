@@ -31,6 +31,7 @@ Public Class MainFormTests
 
     Private Shared Function SaveAs(name As String) As String
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "sc-tests", name & ".xml")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
         DataModelStore.SetFilePath(path)
         DataModelStore.SaveModel()
         Return path

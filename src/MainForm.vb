@@ -530,7 +530,7 @@ Partial Public NotInheritable Class MainForm
                     ' A new track is started when nothing is playing yet, or when the player
                     ' reports the current track's index with a count of -1. Any other status means
                     ' the current track is still running.
-                    If Me.currentMusic Is Nothing OrElse (status.GetIndex() = Me.currentMusic.GetMusicFileModel().Track AndAlso status.GetCount() = -1) Then
+                    If Me.currentMusic Is Nothing OrElse (status.GetIndex() = Me.currentMusic.GetMusicFileModel().Track AndAlso status.GetPosition() = -1) Then
                         Me.tickCount = 0
                         Dim model As DataModel = DataModelStore.GetModel()
                         If model.CanNextPlay() Then
@@ -576,7 +576,7 @@ Partial Public NotInheritable Class MainForm
 
                         ' At most one effect fires per tick. If two effects share a position, the
                         ' second fires on the following tick.
-                        If Me.currentEffect IsNot Nothing AndAlso status.GetMode() = WinampController.PlaybackState.playing AndAlso status.GetCount() >= Me.currentEffect.EffectPosition Then
+                        If Me.currentEffect IsNot Nothing AndAlso status.GetMode() = WinampController.PlaybackState.playing AndAlso status.GetPosition() >= Me.currentEffect.EffectPosition Then
                             ' While random presets drive the equalizer, equalizer effects are
                             ' skipped. The cursor still advances past them so later effects are
                             ' not blocked.
@@ -770,10 +770,10 @@ Partial Public NotInheritable Class MainForm
         Dim statusText As New StringBuilder()
         If status = PlayStatus.Playing Then
             statusText.Append(StringResolver.ResolveString(-45389441))
-            statusText.Append(TimeFormatter.FormatMilliseconds(entry.GetCount()))
+            statusText.Append(TimeFormatter.FormatMilliseconds(entry.GetPosition()))
         ElseIf status = PlayStatus.Paused Then
             statusText.Append(StringResolver.ResolveString(-45389426))
-            statusText.Append(TimeFormatter.FormatMilliseconds(entry.GetCount()))
+            statusText.Append(TimeFormatter.FormatMilliseconds(entry.GetPosition()))
         Else
             statusText.Append(StringResolver.ResolveString(-45389411))
         End If

@@ -218,12 +218,12 @@ Public NotInheritable Class MusicImportForm
             Dim Ext = IO.Path.GetExtension(AddFilePath.ToLower())
 
             If _Extention.Contains(Ext) Then
-                ' Each entry is passed on as the path from GetNote(). Entries whose extension is
+                ' Each entry is passed on as the path from GetPath(). Entries whose extension is
                 ' not in the settings are dropped later by AddMusicFilesConv.
                 Dim ConvFile As List(Of TrackInfo) = PlaylistReader.ReadPlaylist(AddFilePath)
 
                 For Each File In ConvFile
-                    AddArray.Add(File.GetNote())
+                    AddArray.Add(File.GetPath())
                 Next
             Else
                 AddArray.Add(AddFilePath)
@@ -269,7 +269,7 @@ Public NotInheritable Class MusicImportForm
                     .FilePath = FileAddFile
                     .ArtistAndTitle = MusicMeta.GetDescription()
                     ' Stored as the length shown through TimeFormatter.FormatSeconds.
-                    .MusicLength = MusicMeta.GetPriority()
+                    .MusicLength = MusicMeta.GetLength()
                 End With
                 MusicFiles.Add(NewFile)
 

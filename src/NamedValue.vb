@@ -1,5 +1,5 @@
 ''' <summary>
-''' 名前・説明・優先度を保持する
+''' 名前・説明・長さを保持する
 ''' </summary>
 Public NotInheritable Class NamedValue
 
@@ -14,15 +14,15 @@ Public NotInheritable Class NamedValue
     Private _description As String
 
     ''' <summary>
-    ''' 優先度
+    ''' 長さ
     ''' </summary>
-    Private _priority As Integer
+    Private _length As Integer
 
     ''' <summary>
     ''' 名前を取得します
     ''' </summary>
     Public Function GetName() As String
-        ' A plain holder with no validation. The strings stay Nothing and the priority stays 0
+        ' A plain holder with no validation. The strings stay Nothing and the length stays 0
         ' until they are set, so callers must handle unset values.
         Return _name
     End Function
@@ -49,17 +49,17 @@ Public NotInheritable Class NamedValue
     End Sub
 
     ''' <summary>
-    ''' 優先度を取得します
+    ''' 長さを取得します
     ''' </summary>
-    Public Function GetPriority() As Integer
-        Return _priority
+    Public Function GetLength() As Integer
+        Return _length
     End Function
 
     ''' <summary>
-    ''' 優先度を設定します
+    ''' 長さを設定します
     ''' </summary>
-    Public Sub SetPriority(ByVal value As Integer)
-        _priority = value
+    Public Sub SetLength(ByVal value As Integer)
+        _length = value
     End Sub
 
 End Class

@@ -10,7 +10,7 @@ Partial Public NotInheritable Class NativeMethods
     ''' Returns IntPtr, so an address answered by the player keeps its full pointer width.
     ''' </summary>
     <DllImport("user32.dll", EntryPoint:="SendMessage", CharSet:=CharSet.Auto, SetLastError:=True)>
-    Public Shared Function SendMessage2(hWnd As IntPtr, Msg As UInteger, wParam As Integer, lParam As Integer) As IntPtr
+    Public Shared Function SendMessageForAddress(hWnd As IntPtr, Msg As UInteger, wParam As Integer, lParam As Integer) As IntPtr
     End Function
 
     ''' <summary>

@@ -30,11 +30,11 @@ Public NotInheritable Class PlaylistReader
                     If lines(i).StartsWith("#EXTINF:") Then
                         ' 8 is the length of "#EXTINF:". A split limit of 2 keeps commas in
                         ' titles: "#EXTINF:123,A, B" gives 123 and "A, B".
-                        Dim rtndData As String = lines(i).Substring(8)
-                        Dim rtndSplit As String() = rtndData.Split(New Char() {","c}, 2)
+                        Dim extinfText As String = lines(i).Substring(8)
+                        Dim extinfFields As String() = extinfText.Split(New Char() {","c}, 2)
 
-                        data.SetIndex(CInt(rtndSplit(0)))
-                        data.SetTitle(rtndSplit(1))
+                        data.SetLength(CInt(extinfFields(0)))
+                        data.SetTitle(extinfFields(1))
 
                     Else
                         Throw New System.FormatException(CStr(i + 1) & "Line No NO EXTINF ")
@@ -42,10 +42,10 @@ Public NotInheritable Class PlaylistReader
 
                     'パス行
                     If System.IO.Path.IsPathRooted(lines(i + 1)) Then
-                        data.SetNote(lines(i + 1))
+                        data.SetPath(lines(i + 1))
                     Else
                         ' Relative paths are resolved against the playlist's folder.
-                        data.SetNote(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(filePath), lines(i + 1)))
+                        data.SetPath(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(filePath), lines(i + 1)))
                     End If
 
                     ret.Add(data)

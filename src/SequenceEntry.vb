@@ -11,9 +11,9 @@ Public NotInheritable Class SequenceEntry
     Private _index As Integer
 
     ''' <summary>
-    ''' 回数
+    ''' 再生位置
     ''' </summary>
-    Private _count As Integer
+    Private _position As Integer
 
     ''' <summary>
     ''' テキスト
@@ -40,17 +40,17 @@ Public NotInheritable Class SequenceEntry
     End Sub
 
     ''' <summary>
-    ''' 回数を取得します
+    ''' 再生位置を取得します
     ''' </summary>
-    Public Function GetCount() As Integer
-        Return _count
+    Public Function GetPosition() As Integer
+        Return _position
     End Function
 
     ''' <summary>
-    ''' 回数を設定します
+    ''' 再生位置を設定します
     ''' </summary>
-    Public Sub SetCount(ByVal value As Integer)
-        _count = value
+    Public Sub SetPosition(ByVal value As Integer)
+        _position = value
     End Sub
 
     ''' <summary>
@@ -87,7 +87,7 @@ Public NotInheritable Class SequenceEntry
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function ToString() As String
-        ' Writes the fields in the order index, mode, count, text, with the mode as its enum name.
+        ' Writes the fields in the order index, mode, position, text, with the mode as its enum name.
         ' The text goes last and is written as is, so any comma inside it cannot be told apart
         ' from a separator when the line is split.
         Dim sb As New StringBuilder()
@@ -95,7 +95,7 @@ Public NotInheritable Class SequenceEntry
         sb.Append(","c)
         sb.Append(GetMode().ToString())
         sb.Append(","c)
-        sb.Append(Format(GetCount(), ""))
+        sb.Append(Format(GetPosition(), ""))
         sb.Append(","c)
         sb.Append(GetText())
         Return sb.ToString()

@@ -1,12 +1,12 @@
 ''' <summary>
-''' 番号・タイトル・備考を保持する
+''' 長さ・タイトル・パスを保持する
 ''' </summary>
 Public NotInheritable Class TrackInfo
 
     ''' <summary>
-    ''' 番号
+    ''' 長さ
     ''' </summary>
-    Private _index As Integer
+    Private _length As Integer
 
     ''' <summary>
     ''' タイトル
@@ -14,24 +14,24 @@ Public NotInheritable Class TrackInfo
     Private _title As String
 
     ''' <summary>
-    ''' 備考
+    ''' パス
     ''' </summary>
-    Private _note As String
+    Private _path As String
 
     ''' <summary>
-    ''' 番号を取得します
+    ''' 長さを取得します
     ''' </summary>
-    Public Function GetIndex() As Integer
-        ' A plain holder with no validation. The strings stay Nothing and the index stays 0 until
+    Public Function GetLength() As Integer
+        ' A plain holder with no validation. The strings stay Nothing and the length stays 0 until
         ' they are set, so callers must handle unset values.
-        Return _index
+        Return _length
     End Function
 
     ''' <summary>
-    ''' 番号を設定します
+    ''' 長さを設定します
     ''' </summary>
-    Public Sub SetIndex(ByVal value As Integer)
-        _index = value
+    Public Sub SetLength(ByVal value As Integer)
+        _length = value
     End Sub
 
     ''' <summary>
@@ -49,17 +49,17 @@ Public NotInheritable Class TrackInfo
     End Sub
 
     ''' <summary>
-    ''' 備考を取得します
+    ''' パスを取得します
     ''' </summary>
-    Public Function GetNote() As String
-        Return _note
+    Public Function GetPath() As String
+        Return _path
     End Function
 
     ''' <summary>
-    ''' 備考を設定します
+    ''' パスを設定します
     ''' </summary>
-    Public Sub SetNote(ByVal value As String)
-        _note = value
+    Public Sub SetPath(ByVal value As String)
+        _path = value
     End Sub
 
 End Class

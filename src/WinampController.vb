@@ -52,10 +52,10 @@ Partial Public NotInheritable Class WinampController
     ''' <summary>現在のプレーヤのステータスが返されます.</summary>
     ''' <returns>現在のプレーヤのステータス</returns>
     Private Function GetCurrentPlayStatus() As PlaybackState
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
         ' 1024 is WM_USER. The player reads the command number from lParam and its argument from
         ' wParam.
-        Return CType(NativeMethods.SendMessage(Result,
+        Return CType(NativeMethods.SendMessage(WindowHandle,
                                                1024UI,
                                                0,
                                                104),
@@ -65,9 +65,9 @@ Partial Public NotInheritable Class WinampController
     ''' <summary>現在のプレーヤで再生中の動画インデックスが返されます.</summary>
     ''' <returns>現在のプレーヤで再生中の動画インデックス</returns>
     Private Function GetMovieIndex() As Integer
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
         ' Query 125 answers a zero-based position, and +1 makes it one-based, so 0 becomes 1.
-        Return NativeMethods.SendMessage(Result,
+        Return NativeMethods.SendMessage(WindowHandle,
                                          1024UI,
                                          0,
                                          125) + 1
@@ -77,19 +77,19 @@ Partial Public NotInheritable Class WinampController
     ''' <returns>動画名</returns>
     Private Function GetMovieName(Index As Integer) As String
         Dim ProcessHandle As IntPtr
-        Dim Handle As IntPtr
+        Dim NameAddress As IntPtr
         Dim Buffer As Text.StringBuilder
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
         ' Query 211 answers an address inside the player's memory, not the text itself.
-        Handle = NativeMethods.SendMessage2(Result,
-                                            1024UI,
-                                            Index,
-                                            211)
+        NameAddress = NativeMethods.SendMessageForAddress(WindowHandle,
+                                                          1024UI,
+                                                          Index,
+                                                          211)
         Buffer = New Text.StringBuilder(500)
         ProcessHandle = Me._WinampProcess.GetHandle()
         ' Reads at most 500 bytes, so a longer title comes back cut.
         NativeMethods.ReadProcessMemory(ProcessHandle,
-                                        Handle,
+                                        NameAddress,
                                         Buffer,
                                         500,
                                         Nothing)
@@ -98,9 +98,9 @@ Partial Public NotInheritable Class WinampController
 
     ''' <summary>現在のプレーヤで再生中の動画の再生時間が返されます.</summary>
     ''' <returns>現在のプレーヤで再生中の動画の再生時間</returns>
-    Private Function GetMovieTotalTime() As Integer
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
-        Return NativeMethods.SendMessage(Result,
+    Private Function GetMoviePosition() As Integer
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        Return NativeMethods.SendMessage(WindowHandle,
                                          1024UI,
                                          0,
                                          105)
@@ -108,9 +108,9 @@ Partial Public NotInheritable Class WinampController
 
     ''' <summary>現在のプレーヤのフルスクリーン状況が変更されます.</summary>
     Private Sub SetFullScreenMessage()
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
         ' 273 is WM_COMMAND, and 40157 is the menu command this class sends for full screen.
-        NativeMethods.SendMessage(Result,
+        NativeMethods.SendMessage(WindowHandle,
                                   273UI,
                                   40157,
                                   0)
@@ -123,7 +123,7 @@ Partial Public NotInheritable Class WinampController
     End Function
 
     Public Sub CloseWinamp()
-        Me._WinampProcess.CloseMainWindow2()
+        Me._WinampProcess.CloseMainWindow()
     End Sub
 
     ''' <summary>
@@ -134,12 +134,12 @@ Partial Public NotInheritable Class WinampController
         Dim Index As Integer = GetMovieIndex()
         Dim Name As String = GetMovieName(Index - 1)
         Dim Status As PlaybackState = GetCurrentPlayStatus()
-        Dim TotalTime As Integer = GetMovieTotalTime()
+        Dim Position As Integer = GetMoviePosition()
         Dim Entry As New SequenceEntry()
         With Entry
             .SetIndex(Index)
             .SetText(Name)
-            .SetCount(TotalTime)
+            .SetPosition(Position)
             .SetMode(Status)
         End With
         Return Entry
@@ -151,8 +151,8 @@ Partial Public NotInheritable Class WinampController
     ''' </summary>
     Public Sub PauseIfPlaying()
         If GetCurrentPlayStatus() = PlaybackState.playing Then
-            Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
-            NativeMethods.SendMessage(Result,
+            Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+            NativeMethods.SendMessage(WindowHandle,
                                       273UI,
                                       40046,
                                       0)
@@ -161,8 +161,8 @@ Partial Public NotInheritable Class WinampController
 
     Public Sub ResumeIfPaused()
         If GetCurrentPlayStatus() = PlaybackState.paused Then
-            Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
-            NativeMethods.SendMessage(Result,
+            Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+            NativeMethods.SendMessage(WindowHandle,
                                       273UI,
                                       40046,
                                       0)
@@ -172,8 +172,8 @@ Partial Public NotInheritable Class WinampController
     Public Sub StopIfActive()
         ' Paused and playing both count as active, so either one gets the stop command.
         If GetCurrentPlayStatus() <> PlaybackState.not_playing Then
-            Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
-            NativeMethods.SendMessage(Result,
+            Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+            NativeMethods.SendMessage(WindowHandle,
                                       273UI,
                                       40047,
                                       0)
@@ -211,8 +211,8 @@ Partial Public NotInheritable Class WinampController
                     StructPointer = Marshal.AllocHGlobal(CInt(StructSize))
                     Marshal.StructureToPtr(FileInfo, StructPointer, True)
                     NativeMethods.WriteProcessMemory(ProcessHandle, StructMemory.Address(), StructPointer, StructSize, Nothing)
-                    Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
-                    NativeMethods.SendMessage(Result,
+                    Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+                    NativeMethods.SendMessage(WindowHandle,
                                               1024UI,
                                               StructMemory.Address(),
                                               291)
@@ -220,7 +220,7 @@ Partial Public NotInheritable Class WinampController
                     ' read again from the player's memory.
                     NativeMethods.ReadProcessMemory(ProcessHandle, StructMemory.Address(), StructPointer, Marshal.SizeOf(FileInfo), Nothing)
                     FileInfo = CType(Marshal.PtrToStructure(StructPointer, FileInfo.GetType()), NativeMethods.CopyDataStruct)
-                    Info.SetPriority(FileInfo.Value)
+                    Info.SetLength(FileInfo.Value)
                     Dim Buffer As New Text.StringBuilder(255)
                     ' Reads up to 255 bytes from the result area the struct points at.
                     NativeMethods.ReadProcessMemory(ProcessHandle, FileInfo.Buffer, Buffer, 255, Nothing)
@@ -238,8 +238,8 @@ Partial Public NotInheritable Class WinampController
 #End Region
 
     Public Sub DeletePlaylist()
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
-        NativeMethods.SendMessage(Result,
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        NativeMethods.SendMessage(WindowHandle,
                                   1024UI,
                                   0,
                                   101)
@@ -254,15 +254,15 @@ Partial Public NotInheritable Class WinampController
         Wrapper.Text = MoviePath
         ' Byte count in code page 932 plus the terminator, e.g. "a.mp4" gives 6.
         Wrapper.Size = Text.Encoding.GetEncoding(932).GetByteCount(Wrapper.Text) + 1
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
         ' 74 is WM_COPYDATA. Type 100 tells the player the data is a file path to add.
-        NativeMethods.SendMessage(Result,
+        NativeMethods.SendMessage(WindowHandle,
                                   74UI,
                                   IntPtr.Zero,
                                   Wrapper)
         ' Waits 250 ms, so query 124 answers after the player has handled the path.
         Threading.Thread.Sleep(250)
-        Return NativeMethods.SendMessage(Result,
+        Return NativeMethods.SendMessage(WindowHandle,
                                          1024UI,
                                          0,
                                          124)
@@ -273,12 +273,12 @@ Partial Public NotInheritable Class WinampController
 #Region " プレーヤーを操作するメソッド "
 
     Public Sub PlayTrackAt(Index As Integer)
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
-        NativeMethods.SendMessage(Result,
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        NativeMethods.SendMessage(WindowHandle,
                                   1024UI,
                                   Index - 1,
                                   121)
-        NativeMethods.SendMessage(Result,
+        NativeMethods.SendMessage(WindowHandle,
                                   273UI,
                                   40045,
                                   0)
@@ -288,8 +288,8 @@ Partial Public NotInheritable Class WinampController
     End Sub
 
     Public Sub SeekTo(Value As Integer)
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
-        NativeMethods.SendMessage(Result,
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        NativeMethods.SendMessage(WindowHandle,
                                   1024UI,
                                   Value,
                                   106)
@@ -302,25 +302,25 @@ Partial Public NotInheritable Class WinampController
         Dim Param As Integer = &HDB000000
         Param += Value
         Param += (CInt(Band) * &H10000)
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
-        NativeMethods.SendMessage(Result,
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        NativeMethods.SendMessage(WindowHandle,
                                   1024UI,
                                   Param,
                                   128)
     End Sub
 
-    Public Sub SetRepeatMode(Value As Integer)
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
-        NativeMethods.SendMessage(Result,
+    Public Sub SetPanning(Value As Integer)
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+        NativeMethods.SendMessage(WindowHandle,
                                   1024UI,
                                   Value,
                                   123)
     End Sub
 
-    Public Sub SetShuffleMode(Value As Byte)
-        Dim Result As IntPtr = Me._WinampProcess.GetMainWindowHandle()
+    Public Sub SetVolume(Value As Byte)
+        Dim WindowHandle As IntPtr = Me._WinampProcess.GetMainWindowHandle()
         ' The byte is widened unchanged, so only 0 to 255 can be sent.
-        NativeMethods.SendMessage(Result,
+        NativeMethods.SendMessage(WindowHandle,
                                   1024UI,
                                   CInt(Value),
                                   122)

@@ -5,7 +5,7 @@ Imports System.IO
 ''' </summary>
 Public NotInheritable Class WinampProcess
 
-    Private WithEvents _COProcess As System.Diagnostics.Process
+    Private WithEvents _PlayerProcess As System.Diagnostics.Process
     Private _PlayerVersion As VersionValue
 
     ''' <summary>
@@ -15,7 +15,7 @@ Public NotInheritable Class WinampProcess
     Public Sub New()
         Dim ProcessList As System.Diagnostics.Process() = System.Diagnostics.Process.GetProcessesByName("PotPlayerMini")
         If ProcessList.Count > 0 Then
-            Me._COProcess = ProcessList(0)
+            Me._PlayerProcess = ProcessList(0)
         Else
             Dim RegistryKey As Microsoft.Win32.RegistryKey = Nothing
             ' On 64-bit Windows this reads the 32-bit registry view under Wow6432Node.
@@ -28,19 +28,19 @@ Public NotInheritable Class WinampProcess
                 Throw New ProcessLaunchException("プレーヤーの起動用レジストリが見つかりません")
             End If
 
-            Dim RegistryValueName As String
+            Dim PlayerPath As String
             Dim RegistryValueCount As Integer
             Dim RegistryValueNames As String() = RegistryKey.GetValueNames()
             For RegistryValueCount = 0 To RegistryValueNames.Length - 1
-                RegistryValueName = CStr(RegistryKey.GetValue(RegistryValueNames(RegistryValueCount)))
+                PlayerPath = CStr(RegistryKey.GetValue(RegistryValueNames(RegistryValueCount)))
                 ' Every value in the key must hold a path ending with the executable name, in any
                 ' case. The first value that does not aborts the launch.
-                If RegistryValueName.EndsWith("potplayermini.exe", StringComparison.OrdinalIgnoreCase) Then
-                    If File.Exists(RegistryValueName) Then
-                        Me._COProcess = System.Diagnostics.Process.Start(RegistryValueName)
+                If PlayerPath.EndsWith("potplayermini.exe", StringComparison.OrdinalIgnoreCase) Then
+                    If File.Exists(PlayerPath) Then
+                        Me._PlayerProcess = System.Diagnostics.Process.Start(PlayerPath)
                         ' Messages need a window handle, so this polls in 100 ms steps until one
                         ' exists.
-                        While Me._COProcess.MainWindowHandle.ToInt32() = 0
+                        While Me._PlayerProcess.MainWindowHandle.ToInt32() = 0
                             System.Threading.Thread.Sleep(100)
                         End While
                     End If
@@ -49,12 +49,12 @@ Public NotInheritable Class WinampProcess
                 End If
             Next
             RegistryKey.Close()
-            If Me._COProcess Is Nothing Then
+            If Me._PlayerProcess Is Nothing Then
                 Throw New ProcessLaunchException("プレーヤーの起動に失敗しました")
             End If
         End If
-        Me._COProcess.EnableRaisingEvents = True
-        Me._PlayerVersion = New VersionValue(Me._COProcess.MainModule.FileVersionInfo.FileMajorPart, Me._COProcess.MainModule.FileVersionInfo.FileMinorPart, Me._COProcess.MainModule.FileVersionInfo.FileBuildPart)
+        Me._PlayerProcess.EnableRaisingEvents = True
+        Me._PlayerVersion = New VersionValue(Me._PlayerProcess.MainModule.FileVersionInfo.FileMajorPart, Me._PlayerProcess.MainModule.FileVersionInfo.FileMinorPart, Me._PlayerProcess.MainModule.FileVersionInfo.FileBuildPart)
         ' Any version whose value is below 5.66 is rejected.
         If (Me._PlayerVersion.GetValue() < 5.66F) Then
             Throw New UnsupportedVersionException("このプレーヤーは対応していません")
@@ -70,7 +70,7 @@ Public NotInheritable Class WinampProcess
         If IsExited() Then
             Throw New ProcessNotRunningException("プレーヤプロセスは終了しています")
         Else
-            Return Me._COProcess.MainWindowHandle
+            Return Me._PlayerProcess.MainWindowHandle
         End If
     End Function
 
@@ -78,22 +78,22 @@ Public NotInheritable Class WinampProcess
         If IsExited() Then
             Throw New ProcessNotRunningException("プレーヤプロセスは終了しています")
         Else
-            Return Me._COProcess.Handle
+            Return Me._PlayerProcess.Handle
         End If
     End Function
 
     Public Function IsExited() As Boolean
-        Return Me._COProcess.HasExited
+        Return Me._PlayerProcess.HasExited
     End Function
 
-    Public Sub CloseMainWindow2()
-        Me._COProcess.CloseMainWindow()
+    Public Sub CloseMainWindow()
+        Me._PlayerProcess.CloseMainWindow()
     End Sub
 
     ''' <summary>
     ''' Re-raised with this wrapper as sender, so listeners never touch the Process object.
     ''' </summary>
-    Private Sub _process_Exited(ByVal sender As Object, ByVal e As EventArgs) Handles _COProcess.Exited
+    Private Sub _PlayerProcess_Exited(ByVal sender As Object, ByVal e As EventArgs) Handles _PlayerProcess.Exited
         RaiseEvent PlayerExited(Me, e)
     End Sub
 

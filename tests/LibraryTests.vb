@@ -104,7 +104,7 @@ Public Class LibraryTests
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
         File.WriteAllLines(path, {"#EXTM3U8", "#EXTINF:3,Café ソング", "/music/Café.wav"}, New Text.UTF8Encoding(False))
         Dim track As TrackInfo = PlaylistReader.ReadPlaylist(path).Single()
-        Assert.Equal({"Café ソング", "/music/Café.wav"}, {track.GetTitle(), track.GetNote()})
+        Assert.Equal({"Café ソング", "/music/Café.wav"}, {track.GetTitle(), track.GetPath()})
     End Sub
 
 End Class

@@ -52,7 +52,7 @@ Public Class PlayerTests
     Public Sub FileInfoGivesTitleAndLengthFromThePlayer()
         Dim info As NamedValue = New WinampController().QueryFileInfo(MakeWav("gamma", 2))
         Assert.Equal("gamma", info.GetDescription())
-        Assert.Equal(2, info.GetPriority())
+        Assert.Equal(2, info.GetLength())
     End Sub
 
     <Fact>

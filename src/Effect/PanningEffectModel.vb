@@ -19,7 +19,7 @@ Namespace Effect
       ''' コマンド 123 がプレーヤーのパンニングを設定する
       ''' </summary>
       Public Overrides Sub Execute(command As WinampController)
-         command.SetRepeatMode(Panning)
+         command.SetPanning(Panning)
       End Sub
 
       Public Overrides Function GetEditForm() As Type

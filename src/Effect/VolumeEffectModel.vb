@@ -19,7 +19,7 @@ Namespace Effect
       ''' コマンド 122 がプレーヤーの音量を設定する
       ''' </summary>
       Public Overrides Sub Execute(command As WinampController)
-         command.SetShuffleMode(Volume)
+         command.SetVolume(Volume)
       End Sub
 
       Public Overrides Function GetEditForm() As Type

@@ -25,72 +25,72 @@ Partial Class MainForm
         Me.components = New System.ComponentModel.Container()
         Me.MainMenuStrip = New System.Windows.Forms.MenuStrip()
         Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FileNewItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FileSaveItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FileOpenItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ContextMenuPause = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ContextMenuVolume = New System.Windows.Forms.ToolStripMenuItem()
         Me.FileMenuSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.MenuExitItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.RepeatItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ShuffleItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolsAppendItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolsInsertItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ContextMenuStop = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolsPlayItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsPauseItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsStopItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.AutoPlayItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ConfirmItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RepeatPlayItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RandomEqualizerItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EffectMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EffectPauseItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EffectJumpItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EffectVolumeItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EffectPanningItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EffectEqualizerItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolsSettingsItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolsPlayItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolsFolderItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OptionsDocumentItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OptionsRunToolItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OptionsAboutItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MainToolStrip = New System.Windows.Forms.ToolStrip()
-        Me.OpenButton = New System.Windows.Forms.ToolStripButton()
+        Me.ToolButtonNew = New System.Windows.Forms.ToolStripButton()
         Me.ToolButtonOpen = New System.Windows.Forms.ToolStripButton()
         Me.ToolButtonSave = New System.Windows.Forms.ToolStripButton()
         Me.ToolSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolButtonOne = New System.Windows.Forms.ToolStripButton()
-        Me.ToolButtonTwo = New System.Windows.Forms.ToolStripButton()
-        Me.ToolButtonThree = New System.Windows.Forms.ToolStripButton()
+        Me.ToolButtonPlay = New System.Windows.Forms.ToolStripButton()
+        Me.ToolButtonPause = New System.Windows.Forms.ToolStripButton()
+        Me.ToolButtonStop = New System.Windows.Forms.ToolStripButton()
         Me.ToolSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.ImportSplitButton = New System.Windows.Forms.ToolStripSplitButton()
-        Me.AddFileItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AddFolderItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ImportAppendItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ImportInsertItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddSplitButton = New System.Windows.Forms.ToolStripSplitButton()
-        Me.DropMenuOne = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DropMenuTwo = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DropMenuThree = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DropMenuFour = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DropMenuFive = New System.Windows.Forms.ToolStripMenuItem()
-        Me.UndoButton = New System.Windows.Forms.ToolStripButton()
+        Me.AddPauseItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AddJumpItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AddVolumeItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AddPanningItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AddEqualizerItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RemoveButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.MoveUpButton = New System.Windows.Forms.ToolStripButton()
         Me.MoveDownButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolSeparator4 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolButtonFour = New System.Windows.Forms.ToolStripButton()
+        Me.ToolButtonDocument = New System.Windows.Forms.ToolStripButton()
         Me.MainStatusStrip = New System.Windows.Forms.StatusStrip()
         Me.StatusMessageLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.StatusProgressLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.StatusTimeLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ListContextMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ContextMenuFirst = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ContextMenuSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ContextMenuInsert = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ContextMenuEdit = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ContextMenuSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ContextMenuMove = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContextMenuPlay = New System.Windows.Forms.ToolStripMenuItem()
-        Me.MenuOpenItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ContextMenuAppend = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuInsert = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ContextMenuAddEffect = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextPauseItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextJumpItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContextVolumeItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContextPanningItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContextEqualizerItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.MenuSaveItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuEdit = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContextMenuSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.ContextMenuRemove = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenDialog = New System.Windows.Forms.OpenFileDialog()
@@ -118,7 +118,7 @@ Partial Class MainForm
         '
         'MainMenuStrip
         '
-        Me.MainMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.ToolsMenuItem, Me.ViewMenuItem, Me.OptionsMenuItem})
+        Me.MainMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.ToolsMenuItem, Me.EffectMenuItem, Me.OptionsMenuItem})
         Me.MainMenuStrip.Location = New System.Drawing.Point(0, 0)
         Me.MainMenuStrip.Name = StringResolver.ResolveString(-45384801)
         Me.MainMenuStrip.Size = New System.Drawing.Size(784, 26)
@@ -127,31 +127,31 @@ Partial Class MainForm
         '
         'FileMenuItem
         '
-        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileOpenItem, Me.ContextMenuPause, Me.ContextMenuVolume, Me.FileMenuSeparator, Me.MenuExitItem})
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileNewItem, Me.FileSaveItem, Me.FileOpenItem, Me.FileMenuSeparator, Me.MenuExitItem})
         Me.FileMenuItem.Name = StringResolver.ResolveString(-45384770)
         Me.FileMenuItem.Size = New System.Drawing.Size(85, 22)
         Me.FileMenuItem.Text = StringResolver.ResolveString(-45384759)
         '
+        'FileNewItem
+        '
+        Me.FileNewItem.Image = LocalizedResources.GetBitmap11()
+        Me.FileNewItem.Name = StringResolver.ResolveString(-45384736)
+        Me.FileNewItem.Size = New System.Drawing.Size(201, 22)
+        Me.FileNewItem.Text = StringResolver.ResolveString(-45384714)
+        '
+        'FileSaveItem
+        '
+        Me.FileSaveItem.Image = LocalizedResources.GetBitmap18()
+        Me.FileSaveItem.Name = StringResolver.ResolveString(-45384695)
+        Me.FileSaveItem.Size = New System.Drawing.Size(201, 22)
+        Me.FileSaveItem.Text = StringResolver.ResolveString(-45384676)
+        '
         'FileOpenItem
         '
-        Me.FileOpenItem.Image = LocalizedResources.GetBitmap11()
-        Me.FileOpenItem.Name = StringResolver.ResolveString(-45384736)
+        Me.FileOpenItem.Image = LocalizedResources.GetBitmap13()
+        Me.FileOpenItem.Name = StringResolver.ResolveString(-45384647)
         Me.FileOpenItem.Size = New System.Drawing.Size(201, 22)
-        Me.FileOpenItem.Text = StringResolver.ResolveString(-45384714)
-        '
-        'ContextMenuPause
-        '
-        Me.ContextMenuPause.Image = LocalizedResources.GetBitmap18()
-        Me.ContextMenuPause.Name = StringResolver.ResolveString(-45384695)
-        Me.ContextMenuPause.Size = New System.Drawing.Size(201, 22)
-        Me.ContextMenuPause.Text = StringResolver.ResolveString(-45384676)
-        '
-        'ContextMenuVolume
-        '
-        Me.ContextMenuVolume.Image = LocalizedResources.GetBitmap13()
-        Me.ContextMenuVolume.Name = StringResolver.ResolveString(-45384647)
-        Me.ContextMenuVolume.Size = New System.Drawing.Size(201, 22)
-        Me.ContextMenuVolume.Text = StringResolver.ResolveString(-45384628)
+        Me.FileOpenItem.Text = StringResolver.ResolveString(-45384628)
         '
         'FileMenuSeparator
         '
@@ -166,34 +166,34 @@ Partial Class MainForm
         '
         'ToolsMenuItem
         '
-        Me.ToolsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RepeatItem, Me.ShuffleItem, Me.ToolsSeparator1, Me.ContextMenuStop, Me.ToolsPauseItem, Me.ToolsStopItem, Me.ToolsSeparator2, Me.AutoPlayItem, Me.ConfirmItem})
+        Me.ToolsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsAppendItem, Me.ToolsInsertItem, Me.ToolsSeparator1, Me.ToolsPlayItem, Me.ToolsPauseItem, Me.ToolsStopItem, Me.ToolsSeparator2, Me.RepeatPlayItem, Me.RandomEqualizerItem})
         Me.ToolsMenuItem.Name = StringResolver.ResolveString(-45384536)
         Me.ToolsMenuItem.Size = New System.Drawing.Size(61, 22)
         Me.ToolsMenuItem.Text = StringResolver.ResolveString(-45384517)
         '
-        'RepeatItem
+        'ToolsAppendItem
         '
-        Me.RepeatItem.Name = StringResolver.ResolveString(-45384498)
-        Me.RepeatItem.Size = New System.Drawing.Size(216, 22)
-        Me.RepeatItem.Text = StringResolver.ResolveString(-45384477)
+        Me.ToolsAppendItem.Name = StringResolver.ResolveString(-45384498)
+        Me.ToolsAppendItem.Size = New System.Drawing.Size(216, 22)
+        Me.ToolsAppendItem.Text = StringResolver.ResolveString(-45384477)
         '
-        'ShuffleItem
+        'ToolsInsertItem
         '
-        Me.ShuffleItem.Name = StringResolver.ResolveString(-45384450)
-        Me.ShuffleItem.Size = New System.Drawing.Size(216, 22)
-        Me.ShuffleItem.Text = StringResolver.ResolveString(-45384426)
+        Me.ToolsInsertItem.Name = StringResolver.ResolveString(-45384450)
+        Me.ToolsInsertItem.Size = New System.Drawing.Size(216, 22)
+        Me.ToolsInsertItem.Text = StringResolver.ResolveString(-45384426)
         '
         'ToolsSeparator1
         '
         Me.ToolsSeparator1.Name = StringResolver.ResolveString(-45384403)
         Me.ToolsSeparator1.Size = New System.Drawing.Size(213, 6)
         '
-        'ContextMenuStop
+        'ToolsPlayItem
         '
-        Me.ContextMenuStop.Image = LocalizedResources.GetBitmap15()
-        Me.ContextMenuStop.Name = StringResolver.ResolveString(-45384373)
-        Me.ContextMenuStop.Size = New System.Drawing.Size(216, 22)
-        Me.ContextMenuStop.Text = StringResolver.ResolveString(-45384359)
+        Me.ToolsPlayItem.Image = LocalizedResources.GetBitmap15()
+        Me.ToolsPlayItem.Name = StringResolver.ResolveString(-45384373)
+        Me.ToolsPlayItem.Size = New System.Drawing.Size(216, 22)
+        Me.ToolsPlayItem.Text = StringResolver.ResolveString(-45384359)
         '
         'ToolsPauseItem
         '
@@ -214,25 +214,25 @@ Partial Class MainForm
         Me.ToolsSeparator2.Name = StringResolver.ResolveString(-45384259)
         Me.ToolsSeparator2.Size = New System.Drawing.Size(213, 6)
         '
-        'AutoPlayItem
+        'RepeatPlayItem
         '
-        Me.AutoPlayItem.CheckOnClick = True
-        Me.AutoPlayItem.Name = StringResolver.ResolveString(-45384232)
-        Me.AutoPlayItem.Size = New System.Drawing.Size(216, 22)
-        Me.AutoPlayItem.Text = StringResolver.ResolveString(-45384215)
+        Me.RepeatPlayItem.CheckOnClick = True
+        Me.RepeatPlayItem.Name = StringResolver.ResolveString(-45384232)
+        Me.RepeatPlayItem.Size = New System.Drawing.Size(216, 22)
+        Me.RepeatPlayItem.Text = StringResolver.ResolveString(-45384215)
         '
-        'ConfirmItem
+        'RandomEqualizerItem
         '
-        Me.ConfirmItem.Name = StringResolver.ResolveString(-45384192)
-        Me.ConfirmItem.Size = New System.Drawing.Size(216, 22)
-        Me.ConfirmItem.Text = StringResolver.ResolveString(-45384165)
+        Me.RandomEqualizerItem.Name = StringResolver.ResolveString(-45384192)
+        Me.RandomEqualizerItem.Size = New System.Drawing.Size(216, 22)
+        Me.RandomEqualizerItem.Text = StringResolver.ResolveString(-45384165)
         '
-        'ViewMenuItem
+        'EffectMenuItem
         '
-        Me.ViewMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EffectPauseItem, Me.EffectJumpItem, Me.EffectVolumeItem, Me.EffectPanningItem, Me.EffectEqualizerItem})
-        Me.ViewMenuItem.Name = StringResolver.ResolveString(-45384130)
-        Me.ViewMenuItem.Size = New System.Drawing.Size(86, 22)
-        Me.ViewMenuItem.Text = StringResolver.ResolveString(-45384113)
+        Me.EffectMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EffectPauseItem, Me.EffectJumpItem, Me.EffectVolumeItem, Me.EffectPanningItem, Me.EffectEqualizerItem})
+        Me.EffectMenuItem.Name = StringResolver.ResolveString(-45384130)
+        Me.EffectMenuItem.Size = New System.Drawing.Size(86, 22)
+        Me.EffectMenuItem.Text = StringResolver.ResolveString(-45384113)
         '
         'EffectPauseItem
         '
@@ -266,49 +266,49 @@ Partial Class MainForm
         '
         'OptionsMenuItem
         '
-        Me.OptionsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsSettingsItem, Me.ToolsPlayItem, Me.ToolsFolderItem})
+        Me.OptionsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OptionsDocumentItem, Me.OptionsRunToolItem, Me.OptionsAboutItem})
         Me.OptionsMenuItem.Name = StringResolver.ResolveString(-45383857)
         Me.OptionsMenuItem.Size = New System.Drawing.Size(75, 22)
         Me.OptionsMenuItem.Text = StringResolver.ResolveString(-45383842)
         '
-        'ToolsSettingsItem
+        'OptionsDocumentItem
         '
-        Me.ToolsSettingsItem.Image = LocalizedResources.GetBitmap08()
-        Me.ToolsSettingsItem.Name = StringResolver.ResolveString(-45383821)
-        Me.ToolsSettingsItem.Size = New System.Drawing.Size(178, 22)
-        Me.ToolsSettingsItem.Text = StringResolver.ResolveString(-45383802)
+        Me.OptionsDocumentItem.Image = LocalizedResources.GetBitmap08()
+        Me.OptionsDocumentItem.Name = StringResolver.ResolveString(-45383821)
+        Me.OptionsDocumentItem.Size = New System.Drawing.Size(178, 22)
+        Me.OptionsDocumentItem.Text = StringResolver.ResolveString(-45383802)
         '
-        'ToolsPlayItem
+        'OptionsRunToolItem
         '
-        Me.ToolsPlayItem.Name = StringResolver.ResolveString(-45383779)
-        Me.ToolsPlayItem.Size = New System.Drawing.Size(178, 22)
-        Me.ToolsPlayItem.Text = StringResolver.ResolveString(-45383757)
+        Me.OptionsRunToolItem.Name = StringResolver.ResolveString(-45383779)
+        Me.OptionsRunToolItem.Size = New System.Drawing.Size(178, 22)
+        Me.OptionsRunToolItem.Text = StringResolver.ResolveString(-45383757)
         '
-        'ToolsFolderItem
+        'OptionsAboutItem
         '
-        Me.ToolsFolderItem.Name = StringResolver.ResolveString(-45383732)
-        Me.ToolsFolderItem.Size = New System.Drawing.Size(178, 22)
-        Me.ToolsFolderItem.Text = StringResolver.ResolveString(-45383716)
+        Me.OptionsAboutItem.Name = StringResolver.ResolveString(-45383732)
+        Me.OptionsAboutItem.Size = New System.Drawing.Size(178, 22)
+        Me.OptionsAboutItem.Text = StringResolver.ResolveString(-45383716)
         '
         'MainToolStrip
         '
         Me.MainToolStrip.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenButton, Me.ToolButtonOpen, Me.ToolButtonSave, Me.ToolSeparator1, Me.ToolButtonOne, Me.ToolButtonTwo, Me.ToolButtonThree, Me.ToolSeparator2, Me.ImportSplitButton, Me.AddSplitButton, Me.UndoButton, Me.ToolSeparator3, Me.MoveUpButton, Me.MoveDownButton, Me.ToolSeparator4, Me.ToolButtonFour})
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolButtonNew, Me.ToolButtonOpen, Me.ToolButtonSave, Me.ToolSeparator1, Me.ToolButtonPlay, Me.ToolButtonPause, Me.ToolButtonStop, Me.ToolSeparator2, Me.ImportSplitButton, Me.AddSplitButton, Me.RemoveButton, Me.ToolSeparator3, Me.MoveUpButton, Me.MoveDownButton, Me.ToolSeparator4, Me.ToolButtonDocument})
         Me.MainToolStrip.Location = New System.Drawing.Point(0, 26)
         Me.MainToolStrip.Name = StringResolver.ResolveString(-45383687)
         Me.MainToolStrip.Size = New System.Drawing.Size(784, 25)
         Me.MainToolStrip.TabIndex = 1
         Me.MainToolStrip.Text = StringResolver.ResolveString(-45391861)
         '
-        'OpenButton
+        'ToolButtonNew
         '
-        Me.OpenButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.OpenButton.Image = LocalizedResources.GetBitmap11()
-        Me.OpenButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.OpenButton.Name = StringResolver.ResolveString(-45391848)
-        Me.OpenButton.Size = New System.Drawing.Size(23, 22)
-        Me.OpenButton.Text = StringResolver.ResolveString(-45391831)
-        Me.OpenButton.ToolTipText = StringResolver.ResolveString(-45391808)
+        Me.ToolButtonNew.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolButtonNew.Image = LocalizedResources.GetBitmap11()
+        Me.ToolButtonNew.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolButtonNew.Name = StringResolver.ResolveString(-45391848)
+        Me.ToolButtonNew.Size = New System.Drawing.Size(23, 22)
+        Me.ToolButtonNew.Text = StringResolver.ResolveString(-45391831)
+        Me.ToolButtonNew.ToolTipText = StringResolver.ResolveString(-45391808)
         '
         'ToolButtonOpen
         '
@@ -335,35 +335,35 @@ Partial Class MainForm
         Me.ToolSeparator1.Name = StringResolver.ResolveString(-45391672)
         Me.ToolSeparator1.Size = New System.Drawing.Size(6, 25)
         '
-        'ToolButtonOne
+        'ToolButtonPlay
         '
-        Me.ToolButtonOne.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonOne.Image = LocalizedResources.GetBitmap15()
-        Me.ToolButtonOne.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolButtonOne.Name = StringResolver.ResolveString(-45391642)
-        Me.ToolButtonOne.Size = New System.Drawing.Size(23, 22)
-        Me.ToolButtonOne.Text = StringResolver.ResolveString(-45391831)
-        Me.ToolButtonOne.ToolTipText = StringResolver.ResolveString(-45391632)
+        Me.ToolButtonPlay.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolButtonPlay.Image = LocalizedResources.GetBitmap15()
+        Me.ToolButtonPlay.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolButtonPlay.Name = StringResolver.ResolveString(-45391642)
+        Me.ToolButtonPlay.Size = New System.Drawing.Size(23, 22)
+        Me.ToolButtonPlay.Text = StringResolver.ResolveString(-45391831)
+        Me.ToolButtonPlay.ToolTipText = StringResolver.ResolveString(-45391632)
         '
-        'ToolButtonTwo
+        'ToolButtonPause
         '
-        Me.ToolButtonTwo.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonTwo.Image = LocalizedResources.GetBitmap14()
-        Me.ToolButtonTwo.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolButtonTwo.Name = StringResolver.ResolveString(-45391599)
-        Me.ToolButtonTwo.Size = New System.Drawing.Size(23, 22)
-        Me.ToolButtonTwo.Text = StringResolver.ResolveString(-45391763)
-        Me.ToolButtonTwo.ToolTipText = StringResolver.ResolveString(-45391584)
+        Me.ToolButtonPause.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolButtonPause.Image = LocalizedResources.GetBitmap14()
+        Me.ToolButtonPause.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolButtonPause.Name = StringResolver.ResolveString(-45391599)
+        Me.ToolButtonPause.Size = New System.Drawing.Size(23, 22)
+        Me.ToolButtonPause.Text = StringResolver.ResolveString(-45391763)
+        Me.ToolButtonPause.ToolTipText = StringResolver.ResolveString(-45391584)
         '
-        'ToolButtonThree
+        'ToolButtonStop
         '
-        Me.ToolButtonThree.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonThree.Image = LocalizedResources.GetBitmap21()
-        Me.ToolButtonThree.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolButtonThree.Name = StringResolver.ResolveString(-45391511)
-        Me.ToolButtonThree.Size = New System.Drawing.Size(23, 22)
-        Me.ToolButtonThree.Text = StringResolver.ResolveString(-45391493)
-        Me.ToolButtonThree.ToolTipText = StringResolver.ResolveString(-45391470)
+        Me.ToolButtonStop.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolButtonStop.Image = LocalizedResources.GetBitmap21()
+        Me.ToolButtonStop.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolButtonStop.Name = StringResolver.ResolveString(-45391511)
+        Me.ToolButtonStop.Size = New System.Drawing.Size(23, 22)
+        Me.ToolButtonStop.Text = StringResolver.ResolveString(-45391493)
+        Me.ToolButtonStop.ToolTipText = StringResolver.ResolveString(-45391470)
         '
         'ToolSeparator2
         '
@@ -373,7 +373,7 @@ Partial Class MainForm
         'ImportSplitButton
         '
         Me.ImportSplitButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ImportSplitButton.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddFileItem, Me.AddFolderItem})
+        Me.ImportSplitButton.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportAppendItem, Me.ImportInsertItem})
         Me.ImportSplitButton.Image = LocalizedResources.GetBitmap10()
         Me.ImportSplitButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ImportSplitButton.Name = StringResolver.ResolveString(-45391415)
@@ -381,22 +381,22 @@ Partial Class MainForm
         Me.ImportSplitButton.Text = StringResolver.ResolveString(-45391393)
         Me.ImportSplitButton.ToolTipText = StringResolver.ResolveString(-45391365)
         '
-        'AddFileItem
+        'ImportAppendItem
         '
-        Me.AddFileItem.Name = StringResolver.ResolveString(-45391332)
-        Me.AddFileItem.Size = New System.Drawing.Size(166, 22)
-        Me.AddFileItem.Text = StringResolver.ResolveString(-45384477)
+        Me.ImportAppendItem.Name = StringResolver.ResolveString(-45391332)
+        Me.ImportAppendItem.Size = New System.Drawing.Size(166, 22)
+        Me.ImportAppendItem.Text = StringResolver.ResolveString(-45384477)
         '
-        'AddFolderItem
+        'ImportInsertItem
         '
-        Me.AddFolderItem.Name = StringResolver.ResolveString(-45391311)
-        Me.AddFolderItem.Size = New System.Drawing.Size(166, 22)
-        Me.AddFolderItem.Text = StringResolver.ResolveString(-45384426)
+        Me.ImportInsertItem.Name = StringResolver.ResolveString(-45391311)
+        Me.ImportInsertItem.Size = New System.Drawing.Size(166, 22)
+        Me.ImportInsertItem.Text = StringResolver.ResolveString(-45384426)
         '
         'AddSplitButton
         '
         Me.AddSplitButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.AddSplitButton.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DropMenuOne, Me.DropMenuTwo, Me.DropMenuThree, Me.DropMenuFour, Me.DropMenuFive})
+        Me.AddSplitButton.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddPauseItem, Me.AddJumpItem, Me.AddVolumeItem, Me.AddPanningItem, Me.AddEqualizerItem})
         Me.AddSplitButton.Image = LocalizedResources.GetBitmap04()
         Me.AddSplitButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.AddSplitButton.Name = StringResolver.ResolveString(-45391287)
@@ -404,45 +404,45 @@ Partial Class MainForm
         Me.AddSplitButton.Text = StringResolver.ResolveString(-45391393)
         Me.AddSplitButton.ToolTipText = StringResolver.ResolveString(-45391261)
         '
-        'DropMenuOne
+        'AddPauseItem
         '
-        Me.DropMenuOne.Name = StringResolver.ResolveString(-45391224)
-        Me.DropMenuOne.Size = New System.Drawing.Size(190, 22)
-        Me.DropMenuOne.Text = StringResolver.ResolveString(-45384076)
+        Me.AddPauseItem.Name = StringResolver.ResolveString(-45391224)
+        Me.AddPauseItem.Size = New System.Drawing.Size(190, 22)
+        Me.AddPauseItem.Text = StringResolver.ResolveString(-45384076)
         '
-        'DropMenuTwo
+        'AddJumpItem
         '
-        Me.DropMenuTwo.Name = StringResolver.ResolveString(-45391202)
-        Me.DropMenuTwo.Size = New System.Drawing.Size(190, 22)
-        Me.DropMenuTwo.Text = StringResolver.ResolveString(-45384032)
+        Me.AddJumpItem.Name = StringResolver.ResolveString(-45391202)
+        Me.AddJumpItem.Size = New System.Drawing.Size(190, 22)
+        Me.AddJumpItem.Text = StringResolver.ResolveString(-45384032)
         '
-        'DropMenuThree
+        'AddVolumeItem
         '
-        Me.DropMenuThree.Name = StringResolver.ResolveString(-45391185)
-        Me.DropMenuThree.Size = New System.Drawing.Size(190, 22)
-        Me.DropMenuThree.Text = StringResolver.ResolveString(-45383982)
+        Me.AddVolumeItem.Name = StringResolver.ResolveString(-45391185)
+        Me.AddVolumeItem.Size = New System.Drawing.Size(190, 22)
+        Me.AddVolumeItem.Text = StringResolver.ResolveString(-45383982)
         '
-        'DropMenuFour
+        'AddPanningItem
         '
-        Me.DropMenuFour.Name = StringResolver.ResolveString(-45391166)
-        Me.DropMenuFour.Size = New System.Drawing.Size(190, 22)
-        Me.DropMenuFour.Text = StringResolver.ResolveString(-45383937)
+        Me.AddPanningItem.Name = StringResolver.ResolveString(-45391166)
+        Me.AddPanningItem.Size = New System.Drawing.Size(190, 22)
+        Me.AddPanningItem.Text = StringResolver.ResolveString(-45383937)
         '
-        'DropMenuFive
+        'AddEqualizerItem
         '
-        Me.DropMenuFive.Name = StringResolver.ResolveString(-45391146)
-        Me.DropMenuFive.Size = New System.Drawing.Size(190, 22)
-        Me.DropMenuFive.Text = StringResolver.ResolveString(-45383888)
+        Me.AddEqualizerItem.Name = StringResolver.ResolveString(-45391146)
+        Me.AddEqualizerItem.Size = New System.Drawing.Size(190, 22)
+        Me.AddEqualizerItem.Text = StringResolver.ResolveString(-45383888)
         '
-        'UndoButton
+        'RemoveButton
         '
-        Me.UndoButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.UndoButton.Image = LocalizedResources.GetBitmap01()
-        Me.UndoButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.UndoButton.Name = StringResolver.ResolveString(-45391128)
-        Me.UndoButton.Size = New System.Drawing.Size(23, 22)
-        Me.UndoButton.Text = StringResolver.ResolveString(-45391831)
-        Me.UndoButton.ToolTipText = StringResolver.ResolveString(-45391101)
+        Me.RemoveButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.RemoveButton.Image = LocalizedResources.GetBitmap01()
+        Me.RemoveButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.RemoveButton.Name = StringResolver.ResolveString(-45391128)
+        Me.RemoveButton.Size = New System.Drawing.Size(23, 22)
+        Me.RemoveButton.Text = StringResolver.ResolveString(-45391831)
+        Me.RemoveButton.ToolTipText = StringResolver.ResolveString(-45391101)
         '
         'ToolSeparator3
         '
@@ -474,15 +474,15 @@ Partial Class MainForm
         Me.ToolSeparator4.Name = StringResolver.ResolveString(-45390890)
         Me.ToolSeparator4.Size = New System.Drawing.Size(6, 25)
         '
-        'ToolButtonFour
+        'ToolButtonDocument
         '
-        Me.ToolButtonFour.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonFour.Image = LocalizedResources.GetBitmap08()
-        Me.ToolButtonFour.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolButtonFour.Name = StringResolver.ResolveString(-45390868)
-        Me.ToolButtonFour.Size = New System.Drawing.Size(23, 22)
-        Me.ToolButtonFour.Text = StringResolver.ResolveString(-45391831)
-        Me.ToolButtonFour.ToolTipText = StringResolver.ResolveString(-45390850)
+        Me.ToolButtonDocument.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolButtonDocument.Image = LocalizedResources.GetBitmap08()
+        Me.ToolButtonDocument.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolButtonDocument.Name = StringResolver.ResolveString(-45390868)
+        Me.ToolButtonDocument.Size = New System.Drawing.Size(23, 22)
+        Me.ToolButtonDocument.Text = StringResolver.ResolveString(-45391831)
+        Me.ToolButtonDocument.ToolTipText = StringResolver.ResolveString(-45390850)
         '
         'MainStatusStrip
         '
@@ -519,56 +519,56 @@ Partial Class MainForm
         '
         'ListContextMenu
         '
-        Me.ListContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextMenuFirst, Me.ContextMenuSeparator1, Me.ContextMenuInsert, Me.ContextMenuEdit, Me.ContextMenuSeparator2, Me.ContextMenuMove, Me.MenuSaveItem, Me.ContextMenuSeparator3, Me.ContextMenuRemove})
+        Me.ListContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextMenuPlay, Me.ContextMenuSeparator1, Me.ContextMenuAppend, Me.ContextMenuInsert, Me.ContextMenuSeparator2, Me.ContextMenuAddEffect, Me.ContextMenuEdit, Me.ContextMenuSeparator3, Me.ContextMenuRemove})
         Me.ListContextMenu.Name = StringResolver.ResolveString(-45390715)
         Me.ListContextMenu.Size = New System.Drawing.Size(238, 154)
         '
-        'ContextMenuFirst
+        'ContextMenuPlay
         '
-        Me.ContextMenuFirst.Name = StringResolver.ResolveString(-45390697)
-        Me.ContextMenuFirst.Size = New System.Drawing.Size(237, 22)
-        Me.ContextMenuFirst.Text = StringResolver.ResolveString(-45390671)
+        Me.ContextMenuPlay.Name = StringResolver.ResolveString(-45390697)
+        Me.ContextMenuPlay.Size = New System.Drawing.Size(237, 22)
+        Me.ContextMenuPlay.Text = StringResolver.ResolveString(-45390671)
         '
         'ContextMenuSeparator1
         '
         Me.ContextMenuSeparator1.Name = StringResolver.ResolveString(-45390632)
         Me.ContextMenuSeparator1.Size = New System.Drawing.Size(234, 6)
         '
+        'ContextMenuAppend
+        '
+        Me.ContextMenuAppend.Name = StringResolver.ResolveString(-45390602)
+        Me.ContextMenuAppend.Size = New System.Drawing.Size(237, 22)
+        Me.ContextMenuAppend.Text = StringResolver.ResolveString(-45384477)
+        '
         'ContextMenuInsert
         '
-        Me.ContextMenuInsert.Name = StringResolver.ResolveString(-45390602)
+        Me.ContextMenuInsert.Name = StringResolver.ResolveString(-45390587)
         Me.ContextMenuInsert.Size = New System.Drawing.Size(237, 22)
-        Me.ContextMenuInsert.Text = StringResolver.ResolveString(-45384477)
-        '
-        'ContextMenuEdit
-        '
-        Me.ContextMenuEdit.Name = StringResolver.ResolveString(-45390587)
-        Me.ContextMenuEdit.Size = New System.Drawing.Size(237, 22)
-        Me.ContextMenuEdit.Text = StringResolver.ResolveString(-45384426)
+        Me.ContextMenuInsert.Text = StringResolver.ResolveString(-45384426)
         '
         'ContextMenuSeparator2
         '
         Me.ContextMenuSeparator2.Name = StringResolver.ResolveString(-45390561)
         Me.ContextMenuSeparator2.Size = New System.Drawing.Size(234, 6)
         '
-        'ContextMenuMove
+        'ContextMenuAddEffect
         '
-        Me.ContextMenuMove.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextMenuPlay, Me.MenuOpenItem, Me.ContextVolumeItem, Me.ContextPanningItem, Me.ContextEqualizerItem})
-        Me.ContextMenuMove.Name = StringResolver.ResolveString(-45390539)
-        Me.ContextMenuMove.Size = New System.Drawing.Size(237, 22)
-        Me.ContextMenuMove.Text = StringResolver.ResolveString(-45390519)
+        Me.ContextMenuAddEffect.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextPauseItem, Me.ContextJumpItem, Me.ContextVolumeItem, Me.ContextPanningItem, Me.ContextEqualizerItem})
+        Me.ContextMenuAddEffect.Name = StringResolver.ResolveString(-45390539)
+        Me.ContextMenuAddEffect.Size = New System.Drawing.Size(237, 22)
+        Me.ContextMenuAddEffect.Text = StringResolver.ResolveString(-45390519)
         '
-        'ContextMenuPlay
+        'ContextPauseItem
         '
-        Me.ContextMenuPlay.Name = StringResolver.ResolveString(-45390486)
-        Me.ContextMenuPlay.Size = New System.Drawing.Size(190, 22)
-        Me.ContextMenuPlay.Text = StringResolver.ResolveString(-45384076)
+        Me.ContextPauseItem.Name = StringResolver.ResolveString(-45390486)
+        Me.ContextPauseItem.Size = New System.Drawing.Size(190, 22)
+        Me.ContextPauseItem.Text = StringResolver.ResolveString(-45384076)
         '
-        'MenuOpenItem
+        'ContextJumpItem
         '
-        Me.MenuOpenItem.Name = StringResolver.ResolveString(-45390461)
-        Me.MenuOpenItem.Size = New System.Drawing.Size(190, 22)
-        Me.MenuOpenItem.Text = StringResolver.ResolveString(-45384032)
+        Me.ContextJumpItem.Name = StringResolver.ResolveString(-45390461)
+        Me.ContextJumpItem.Size = New System.Drawing.Size(190, 22)
+        Me.ContextJumpItem.Text = StringResolver.ResolveString(-45384032)
         '
         'ContextVolumeItem
         '
@@ -588,11 +588,11 @@ Partial Class MainForm
         Me.ContextEqualizerItem.Size = New System.Drawing.Size(190, 22)
         Me.ContextEqualizerItem.Text = StringResolver.ResolveString(-45383888)
         '
-        'MenuSaveItem
+        'ContextMenuEdit
         '
-        Me.MenuSaveItem.Name = StringResolver.ResolveString(-45390390)
-        Me.MenuSaveItem.Size = New System.Drawing.Size(237, 22)
-        Me.MenuSaveItem.Text = StringResolver.ResolveString(-45390369)
+        Me.ContextMenuEdit.Name = StringResolver.ResolveString(-45390390)
+        Me.ContextMenuEdit.Size = New System.Drawing.Size(237, 22)
+        Me.ContextMenuEdit.Text = StringResolver.ResolveString(-45390369)
         '
         'ContextMenuSeparator3
         '
@@ -765,62 +765,62 @@ Partial Class MainForm
     Friend WithEvents MainStatusStrip As System.Windows.Forms.StatusStrip
     Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ViewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EffectMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ListContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ContextMenuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuInsert As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuRemove As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ContextMenuMove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuAddEffect As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ContextMenuPlay As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ContextMenuStop As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ContextMenuPause As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ContextMenuVolume As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextPauseItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsPlayItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileSaveItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileOpenItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FileMenuSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MenuExitItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents SaveDialog As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents MenuOpenItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextJumpItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents MenuSaveItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuEdit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SecondaryToolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents PathLabel As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MoveUpButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents MoveDownButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents PlayListGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents ContextMenuFirst As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuPlay As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ContextMenuInsert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuAppend As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextEqualizerItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextPanningItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextVolumeItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolButtonOne As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolButtonTwo As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolButtonThree As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButtonPlay As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButtonPause As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButtonStop As System.Windows.Forms.ToolStripButton
     Friend WithEvents StatusMessageLabel As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents StatusTimeLabel As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AddSplitButton As System.Windows.Forms.ToolStripSplitButton
-    Friend WithEvents DropMenuOne As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DropMenuTwo As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DropMenuThree As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DropMenuFour As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DropMenuFive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddPauseItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddJumpItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddVolumeItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddPanningItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddEqualizerItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolButtonOpen As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolButtonSave As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents FileOpenItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OpenButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolsSettingsItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolsPlayItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolsFolderItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileNewItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolButtonNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents OptionsDocumentItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsRunToolItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsAboutItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolSeparator4 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolButtonFour As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButtonDocument As System.Windows.Forms.ToolStripButton
     Friend WithEvents ImportSplitButton As System.Windows.Forms.ToolStripSplitButton
-    Friend WithEvents AddFileItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AddFolderItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UndoButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ImportAppendItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportInsertItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ExecImageColumn As System.Windows.Forms.DataGridViewImageColumn
     Friend WithEvents NoColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents MusicColumn As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -838,11 +838,11 @@ Partial Class MainForm
     Friend WithEvents EffectEqualizerItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolsPauseItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolsStopItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RepeatItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ShuffleItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsAppendItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsInsertItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolsSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolsSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents AutoPlayItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ConfirmItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RepeatPlayItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RandomEqualizerItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusProgressLabel As System.Windows.Forms.ToolStripStatusLabel
 End Class

@@ -44,16 +44,16 @@ Partial Public NotInheritable Class MainForm
         Me.pauseRequested = False
         Me.activation = New ActivationChecker()
 
-        Me.ToolsPlayItem.Image = ShellIconHelper.GetStockIcon().ToBitmap()
+        Me.OptionsRunToolItem.Image = ShellIconHelper.GetStockIcon().ToBitmap()
 
         'リピート再生をユーザー設定の RepeatPlay と同期
         If Not Me.activation.GetActivation() = ActivationChecker.LicenseCheckResult.NO_LICENSE Then
-            Me.AutoPlayItem.Checked = SettingsAccessor.GetSettings().RepeatPlay
+            Me.RepeatPlayItem.Checked = SettingsAccessor.GetSettings().RepeatPlay
         End If
 
         If Me.activation.GetActivation() = ActivationChecker.LicenseCheckResult.NO_LICENSE Then
-            Me.ToolsPlayItem.Visible = False
-            Me.AutoPlayItem.Enabled = False
+            Me.OptionsRunToolItem.Visible = False
+            Me.RepeatPlayItem.Enabled = False
         End If
 
         SetPathLabel(Color.Black, FontStyle.Regular, String.Empty)
@@ -129,13 +129,13 @@ Partial Public NotInheritable Class MainForm
     ''' </summary>
     Private Sub ListContextMenu_Opening(sender As Object, e As CancelEventArgs) Handles ListContextMenu.Opening
         If Me.PlayListGrid.SelectedRows.Count = 0 Then
-            Me.ContextMenuMove.Enabled = False
-            Me.MenuSaveItem.Enabled = False
-            Me.ContextMenuFirst.Enabled = False
-            Me.ContextMenuRemove.Enabled = False
+            Me.ContextMenuAddEffect.Enabled = False
             Me.ContextMenuEdit.Enabled = False
+            Me.ContextMenuPlay.Enabled = False
+            Me.ContextMenuRemove.Enabled = False
+            Me.ContextMenuInsert.Enabled = False
         Else
-            Me.ContextMenuMove.Enabled = True
+            Me.ContextMenuAddEffect.Enabled = True
             Me.ContextMenuRemove.Enabled = True
 
             Dim selected As PlayListItemBaseModel = Me.GetSelectedItem()
@@ -143,16 +143,16 @@ Partial Public NotInheritable Class MainForm
             ' offered only for music rows. Inserting music needs a non-effect selection, because
             ' it uses the selection's sequence index.
             If TypeOf selected Is EffectBaseModel Then
-                Me.MenuSaveItem.Enabled = True
-                Me.ContextMenuFirst.Enabled = False
-                Me.ContextMenuEdit.Enabled = False
-            Else
-                Me.MenuSaveItem.Enabled = False
                 Me.ContextMenuEdit.Enabled = True
+                Me.ContextMenuPlay.Enabled = False
+                Me.ContextMenuInsert.Enabled = False
+            Else
+                Me.ContextMenuEdit.Enabled = False
+                Me.ContextMenuInsert.Enabled = True
                 If TypeOf selected Is MusicFileItemModel Then
-                    Me.ContextMenuFirst.Enabled = True
+                    Me.ContextMenuPlay.Enabled = True
                 Else
-                    Me.ContextMenuFirst.Enabled = False
+                    Me.ContextMenuPlay.Enabled = False
                 End If
             End If
         End If
@@ -511,14 +511,14 @@ Partial Public NotInheritable Class MainForm
                 Dim status As SequenceEntry = Me.controller.GetNowPlaying()
                 Dim updateRow As New UpdateRowDelegate(AddressOf ScrollToRow)
                 Dim refresh As New RefreshDelegate(AddressOf UpdateControls)
-                Dim setText As New SetPathDelegate(AddressOf SetProgressText)
+                Dim setText As New SetTextDelegate(AddressOf SetProgressText)
                 ' Stop is checked before pause, so a stop request wins even while paused. The
                 ' pause flag is cleared so playback does not resume paused later.
                 If Me.stopRequested Then
                     Me.pauseRequested = False
                     Me.controller.StopIfActive()
                     StopPlayer(CType(sender, PausableTimer), Nothing)
-                    If Me.ConfirmItem.Checked Then
+                    If Me.RandomEqualizerItem.Checked Then
                         EqualizerPresets.ResetEqualizer(Me.controller)
                         Me.Invoke(setText, New Object() {String.Empty})
                     End If
@@ -551,14 +551,14 @@ Partial Public NotInheritable Class MainForm
                             Me.Invoke(updateRow, New Object() {Me.currentMusic.ReleationRow.Index})
                             ResetExecImages()
                             Me.currentMusic.ReleationRow.Cells(StringResolver.ResolveString(-45390090)).Value = LocalizedResources.GetBitmap16()
-                        ElseIf Me.AutoPlayItem.Checked Then
+                        ElseIf Me.RepeatPlayItem.Checked Then
                             ' Clearing currentMusic makes the next tick take the new-track branch
                             ' again. This is how repeat play keeps going.
                             Me.currentMusic = Nothing
                             model.MemorySeqNo = -1
                         Else
                             StopPlayer(CType(sender, PausableTimer), Nothing)
-                            If Me.ConfirmItem.Checked Then
+                            If Me.RandomEqualizerItem.Checked Then
                                 EqualizerPresets.ResetEqualizer(Me.controller)
                                 Me.Invoke(setText, New Object() {String.Empty})
                             End If
@@ -567,7 +567,7 @@ Partial Public NotInheritable Class MainForm
                         ' The playing branch only runs after tickCount has been reset and
                         ' incremented, so it is at least 1 here. A random preset therefore loads
                         ' on ticks 25, 50, 75 and so on after each track starts.
-                        If Me.ConfirmItem.Checked AndAlso Me.tickCount Mod 25 = 0 Then
+                        If Me.RandomEqualizerItem.Checked AndAlso Me.tickCount Mod 25 = 0 Then
                             Dim presetName As String = EqualizerPresets.LoadRandomPreset(Me.controller)
                             Me.Invoke(setText, New Object() {presetName})
                         End If
@@ -580,7 +580,7 @@ Partial Public NotInheritable Class MainForm
                             ' While random presets drive the equalizer, equalizer effects are
                             ' skipped. The cursor still advances past them so later effects are
                             ' not blocked.
-                            If Not Me.ConfirmItem.Checked OrElse Not TypeOf Me.currentEffect Is EqualizerEffectModel Then
+                            If Not Me.RandomEqualizerItem.Checked OrElse Not TypeOf Me.currentEffect Is EqualizerEffectModel Then
                                 Me.Invoke(updateRow, New Object() {Me.currentEffect.ReleationRow.Index})
                                 Me.currentEffect.ReleationRow.Cells(StringResolver.ResolveString(-45390090)).Value = LocalizedResources.GetBitmap05()
                                 Me.currentEffect.Execute(Me.controller)
@@ -603,7 +603,7 @@ Partial Public NotInheritable Class MainForm
                 Me.PlayerTimer.Stop()
                 Me.playerExitReported = True
                 MessageBox.Show(StringResolver.ResolveString(-45384893), StringResolver.ResolveString(-45386850), MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Dim exitHandler As New ShowErrorDelegate(AddressOf ExitApplication)
+                Dim exitHandler As New ExitDelegate(AddressOf ExitApplication)
                 ' Not waited for: under Mono, Application.Exit disposes the form at once, and that
                 ' takes the lock this tick holds.
                 Me.BeginInvoke(exitHandler)
@@ -624,25 +624,25 @@ Partial Public NotInheritable Class MainForm
     Private Sub UpdateControls()
         ' Pause takes precedence over stop, so play is enabled only when stopped and not paused.
         If Me.pauseRequested Then
-            Me.ToolButtonOne.Enabled = False
-            Me.ContextMenuStop.Enabled = False
-            Me.ToolButtonTwo.Enabled = True
+            Me.ToolButtonPlay.Enabled = False
+            Me.ToolsPlayItem.Enabled = False
+            Me.ToolButtonPause.Enabled = True
             Me.ToolsPauseItem.Enabled = True
-            Me.ToolButtonThree.Enabled = True
+            Me.ToolButtonStop.Enabled = True
             Me.ToolsStopItem.Enabled = True
         ElseIf Me.stopRequested Then
-            Me.ToolButtonOne.Enabled = True
-            Me.ContextMenuStop.Enabled = True
-            Me.ToolButtonTwo.Enabled = False
+            Me.ToolButtonPlay.Enabled = True
+            Me.ToolsPlayItem.Enabled = True
+            Me.ToolButtonPause.Enabled = False
             Me.ToolsPauseItem.Enabled = False
-            Me.ToolButtonThree.Enabled = False
+            Me.ToolButtonStop.Enabled = False
             Me.ToolsStopItem.Enabled = False
         Else
-            Me.ToolButtonOne.Enabled = False
-            Me.ContextMenuStop.Enabled = False
-            Me.ToolButtonTwo.Enabled = True
+            Me.ToolButtonPlay.Enabled = False
+            Me.ToolsPlayItem.Enabled = False
+            Me.ToolButtonPause.Enabled = True
             Me.ToolsPauseItem.Enabled = True
-            Me.ToolButtonThree.Enabled = True
+            Me.ToolButtonStop.Enabled = True
             Me.ToolsStopItem.Enabled = True
         End If
 
@@ -651,8 +651,8 @@ Partial Public NotInheritable Class MainForm
         Me.SetEditControlsEnabled(Me.PlayListGrid.Enabled)
 
         If Me.PlayListGrid.SelectedRows.Count > 0 Then
-            Me.AddFolderItem.Enabled = True
-            Me.ShuffleItem.Enabled = False
+            Me.ImportInsertItem.Enabled = True
+            Me.ToolsInsertItem.Enabled = False
             Me.MoveDownButton.Enabled = False
             Me.MoveUpButton.Enabled = False
 
@@ -665,16 +665,16 @@ Partial Public NotInheritable Class MainForm
                 'インデックスが0ではないなら上に移動可能
                 If Not playListIndex = 0 AndAlso Me.PlayListGrid.Enabled Then
                     Me.MoveUpButton.Enabled = True
-                    Me.ShuffleItem.Enabled = True
+                    Me.ToolsInsertItem.Enabled = True
                 End If
 
                 'インデックスが最後でないなら下に移動可能
                 If Not playListIndex = model.PlaySequence.Count - 1 AndAlso Me.PlayListGrid.Enabled Then
                     Me.MoveDownButton.Enabled = True
-                    Me.ShuffleItem.Enabled = True
+                    Me.ToolsInsertItem.Enabled = True
                 End If
             Else
-                Me.AddFolderItem.Enabled = False
+                Me.ImportInsertItem.Enabled = False
                 Dim effect As EffectBaseModel = CType(selected, EffectBaseModel)
                 Dim musicItem As MusicFileItemModel = model.GetMusicFileFromUniqId(effect.MusicFileItemModelUniqId)
                 Dim effectIndex As Integer = musicItem.GetEffectItemIndex(effect)
@@ -689,28 +689,28 @@ Partial Public NotInheritable Class MainForm
                 End If
             End If
         Else
-            Me.ViewMenuItem.Enabled = False
+            Me.EffectMenuItem.Enabled = False
             Me.AddSplitButton.Enabled = False
-            Me.UndoButton.Enabled = False
-            Me.AddFolderItem.Enabled = False
-            Me.ShuffleItem.Enabled = False
+            Me.RemoveButton.Enabled = False
+            Me.ImportInsertItem.Enabled = False
+            Me.ToolsInsertItem.Enabled = False
             Me.MoveDownButton.Enabled = False
             Me.MoveUpButton.Enabled = False
         End If
     End Sub
 
     Private Sub SetEditControlsEnabled(ByVal setting As Boolean)
-        Me.OpenButton.Enabled = setting
+        Me.ToolButtonNew.Enabled = setting
         Me.ToolButtonOpen.Enabled = setting
         Me.ToolButtonSave.Enabled = setting
         Me.ImportSplitButton.Enabled = setting
-        Me.RepeatItem.Enabled = setting
+        Me.ToolsAppendItem.Enabled = setting
         Me.AddSplitButton.Enabled = setting
-        Me.UndoButton.Enabled = setting
+        Me.RemoveButton.Enabled = setting
         Me.FileMenuItem.Enabled = setting
-        Me.ViewMenuItem.Enabled = setting
-        Me.ToolsPlayItem.Enabled = setting
-        Me.ToolsFolderItem.Enabled = setting
+        Me.EffectMenuItem.Enabled = setting
+        Me.OptionsRunToolItem.Enabled = setting
+        Me.OptionsAboutItem.Enabled = setting
     End Sub
 #End Region
 
@@ -789,18 +789,18 @@ Partial Public NotInheritable Class MainForm
 #End Region
 
 #Region "メニュー・ボタン処理"
-    Private Sub ContextMenuFirst_Click(sender As Object, e As EventArgs) Handles ContextMenuFirst.Click
+    Private Sub ContextMenuPlay_Click(sender As Object, e As EventArgs) Handles ContextMenuPlay.Click
         PlaySelected()
     End Sub
 
-    Private Sub ImportMusicFiles_Click(sender As Object, e As EventArgs) Handles ContextMenuEdit.Click, ContextMenuInsert.Click, AddFileItem.Click, AddFolderItem.Click, RepeatItem.Click, ShuffleItem.Click
+    Private Sub ImportMusicFiles_Click(sender As Object, e As EventArgs) Handles ContextMenuInsert.Click, ContextMenuAppend.Click, ImportAppendItem.Click, ImportInsertItem.Click, ToolsAppendItem.Click, ToolsInsertItem.Click
         Using importForm As New MusicImportForm(Me.controller)
             If importForm.ShowDialog(Me) = DialogResult.OK Then
                 Dim menuItem As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
                 ' These items insert the chosen files at the selected position. All other senders
                 ' append to the end of the playlist.
-                If menuItem.Name.Equals(Me.ContextMenuEdit.Name) OrElse menuItem.Name.Equals(Me.AddFolderItem.Name) _
-                    OrElse menuItem.Name.Equals(Me.ShuffleItem.Name) Then
+                If menuItem.Name.Equals(Me.ContextMenuInsert.Name) OrElse menuItem.Name.Equals(Me.ImportInsertItem.Name) _
+                    OrElse menuItem.Name.Equals(Me.ToolsInsertItem.Name) Then
                     AddMusicFiles(importForm.SelectedFiles, False)
                 Else
                     AddMusicFiles(importForm.SelectedFiles, True)
@@ -840,33 +840,33 @@ Partial Public NotInheritable Class MainForm
         Next
     End Sub
 
-    Private Sub AddPauseEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextMenuPlay.Click, DropMenuOne.Click, EffectPauseItem.Click
+    Private Sub AddPauseEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextPauseItem.Click, AddPauseItem.Click, EffectPauseItem.Click
         EditEffect(New PauseEffectModel())
     End Sub
 
-    Private Sub AddJumpEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuOpenItem.Click, DropMenuTwo.Click, EffectJumpItem.Click
+    Private Sub AddJumpEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextJumpItem.Click, AddJumpItem.Click, EffectJumpItem.Click
         EditEffect(New JumpEffectModel())
     End Sub
 
-    Private Sub AddVolumeEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextVolumeItem.Click, DropMenuThree.Click, EffectVolumeItem.Click
+    Private Sub AddVolumeEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextVolumeItem.Click, AddVolumeItem.Click, EffectVolumeItem.Click
         EditEffect(New VolumeEffectModel())
     End Sub
 
-    Private Sub AddPanningEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextPanningItem.Click, DropMenuFour.Click, EffectPanningItem.Click
+    Private Sub AddPanningEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextPanningItem.Click, AddPanningItem.Click, EffectPanningItem.Click
         EditEffect(New PanningEffectModel())
     End Sub
 
-    Private Sub AddEqualizerEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextEqualizerItem.Click, DropMenuFive.Click, EffectEqualizerItem.Click
+    Private Sub AddEqualizerEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextEqualizerItem.Click, AddEqualizerItem.Click, EffectEqualizerItem.Click
         EditEffect(New EqualizerEffectModel())
     End Sub
 
-    Private Sub EditEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuSaveItem.Click
+    Private Sub EditEffect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextMenuEdit.Click
         Dim effect As EffectBaseModel = CType(GetSelectedItem(), EffectBaseModel)
         EditEffect(effect)
     End Sub
 
     '選択行削除処理
-    Private Sub RemoveItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextMenuRemove.Click, UndoButton.Click
+    Private Sub RemoveItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextMenuRemove.Click, RemoveButton.Click
         Dim selected As PlayListItemBaseModel = GetSelectedItem()
         If TypeOf selected Is EffectBaseModel Then
             Dim effect As EffectBaseModel = CType(selected, EffectBaseModel)
@@ -881,13 +881,13 @@ Partial Public NotInheritable Class MainForm
         Me.RefreshPlayList()
     End Sub
 
-    Private Sub OpenLibrary_Click(sender As Object, e As EventArgs) Handles ContextMenuVolume.Click, ToolButtonOpen.Click
+    Private Sub OpenLibrary_Click(sender As Object, e As EventArgs) Handles FileOpenItem.Click, ToolButtonOpen.Click
         If Me.OpenDialog.ShowDialog() = DialogResult.OK Then
             OpenLibrary(Me.OpenDialog.FileName)
         End If
     End Sub
 
-    Private Sub NewLibrary_Click(sender As Object, e As EventArgs) Handles FileOpenItem.Click, OpenButton.Click
+    Private Sub NewLibrary_Click(sender As Object, e As EventArgs) Handles FileNewItem.Click, ToolButtonNew.Click
         ' The path is cleared before the reload, the same state a failed open leaves behind.
         DataModelStore.SetFilePath(String.Empty)
         DataModelStore.ReloadModel()
@@ -895,23 +895,23 @@ Partial Public NotInheritable Class MainForm
         Me.RefreshPlayList()
     End Sub
 
-    Private Sub SaveLibrary_Click(sender As Object, e As EventArgs) Handles ContextMenuPause.Click, ToolButtonSave.Click
+    Private Sub SaveLibrary_Click(sender As Object, e As EventArgs) Handles FileSaveItem.Click, ToolButtonSave.Click
         SaveLibrary()
     End Sub
 
-    Private Sub Play_Click(sender As Object, e As EventArgs) Handles ContextMenuStop.Click, ToolButtonOne.Click
+    Private Sub Play_Click(sender As Object, e As EventArgs) Handles ToolsPlayItem.Click, ToolButtonPlay.Click
         PlayIndex(0)
     End Sub
 
-    Private Sub Pause_Click(sender As Object, e As EventArgs) Handles ToolButtonTwo.Click, ToolsPauseItem.Click
+    Private Sub Pause_Click(sender As Object, e As EventArgs) Handles ToolButtonPause.Click, ToolsPauseItem.Click
         Me.pauseRequested = Not Me.pauseRequested
     End Sub
 
-    Private Sub Stop_Click(sender As Object, e As EventArgs) Handles ToolButtonThree.Click, ToolsStopItem.Click
+    Private Sub Stop_Click(sender As Object, e As EventArgs) Handles ToolButtonStop.Click, ToolsStopItem.Click
         Me.stopRequested = True
     End Sub
 
-    Private Sub About_Click(sender As Object, e As EventArgs) Handles ToolsFolderItem.Click
+    Private Sub About_Click(sender As Object, e As EventArgs) Handles OptionsAboutItem.Click
         Using aboutDialog As New AboutBox()
             aboutDialog.ShowDialog(Me)
         End Using
@@ -925,7 +925,7 @@ Partial Public NotInheritable Class MainForm
         Me.AddSplitButton.ShowDropDown()
     End Sub
 
-    Private Sub RunTool_Click(sender As Object, e As EventArgs) Handles ToolsPlayItem.Click
+    Private Sub RunTool_Click(sender As Object, e As EventArgs) Handles OptionsRunToolItem.Click
         Try
             Dim commandFileDir As String = Application.StartupPath
             Dim commandFile As String = Path.Combine(commandFileDir, StringResolver.ResolveString(-45389361))
@@ -1000,7 +1000,7 @@ Partial Public NotInheritable Class MainForm
 #End Region
 
 #Region "オプション"
-    Private Sub OpenDocument_Click(sender As Object, e As EventArgs) Handles ToolsSettingsItem.Click, ToolButtonFour.Click
+    Private Sub OpenDocument_Click(sender As Object, e As EventArgs) Handles OptionsDocumentItem.Click, ToolButtonDocument.Click
         Dim documentFile As String = Path.Combine(Application.StartupPath, StringResolver.ResolveString(-45389294))
         Try
             Process.Start(documentFile)
@@ -1009,21 +1009,21 @@ Partial Public NotInheritable Class MainForm
         End Try
     End Sub
 
-    Private Sub AutoPlay_Click(sender As Object, e As EventArgs) Handles AutoPlayItem.Click
+    Private Sub RepeatPlay_Click(sender As Object, e As EventArgs) Handles RepeatPlayItem.Click
         Dim checkItem As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
-        ' AutoPlayItem has CheckOnClick set, so Checked already holds the new state when Click
+        ' RepeatPlayItem has CheckOnClick set, so Checked already holds the new state when Click
         ' fires.
         SettingsAccessor.GetSettings().RepeatPlay = checkItem.Checked
     End Sub
 
-    Private Sub Confirm_Click(sender As Object, e As EventArgs) Handles ConfirmItem.Click
+    Private Sub RandomEqualizer_Click(sender As Object, e As EventArgs) Handles RandomEqualizerItem.Click
         Dim checkItem As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
         'チェックを入れる場合は確認する
         If Not checkItem.Checked AndAlso MessageBox.Show(StringResolver.ResolveString(-45389158), StringResolver.ResolveString(-45389763), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
             Exit Sub
         End If
 
-        ' ConfirmItem does not have CheckOnClick set, so the check mark is toggled here.
+        ' RandomEqualizerItem does not have CheckOnClick set, so the check mark is toggled here.
         checkItem.Checked = Not checkItem.Checked
     End Sub
 #End Region
@@ -1032,10 +1032,10 @@ Partial Public NotInheritable Class MainForm
     ''' These delegates are passed to Invoke so the playback code runs UI updates on the form's
     ''' thread.
     ''' </summary>
-    Private Delegate Sub ShowErrorDelegate()
+    Private Delegate Sub ExitDelegate()
     Private Delegate Sub RefreshDelegate()
     Private Delegate Sub UpdateRowDelegate(ByVal index As Integer)
     Private Delegate Sub SetProgressDelegate(ByVal progress As ProgressForm, ByVal value As Integer)
     Private Delegate Sub ResetStateDelegate()
-    Private Delegate Sub SetPathDelegate(ByVal text As String)
+    Private Delegate Sub SetTextDelegate(ByVal text As String)
 End Class

@@ -48,8 +48,8 @@ Public Class MainFormTests
         Dim form As New MainForm()
         form.Show()
         Try
-            Assert.True(form.ToolButtonOne.Enabled)
-            Assert.False(form.ToolButtonTwo.Enabled Or form.ToolButtonThree.Enabled Or form.MoveUpButton.Enabled Or form.UndoButton.Enabled Or form.AddFolderItem.Enabled)
+            Assert.True(form.ToolButtonPlay.Enabled)
+            Assert.False(form.ToolButtonPause.Enabled Or form.ToolButtonStop.Enabled Or form.MoveUpButton.Enabled Or form.RemoveButton.Enabled Or form.ImportInsertItem.Enabled)
         Finally
             CloseWindow(form)
         End Try
@@ -61,7 +61,7 @@ Public Class MainFormTests
         Dim form As New MainForm()
         form.Show()
         Try
-            Assert.False(form.AutoPlayItem.Enabled)
+            Assert.False(form.RepeatPlayItem.Enabled)
             Assert.Equal({"MessageBoxForm"}, Answering(DialogResult.OK, Sub() form.ToolButtonSave.PerformClick()))
 
             Dim item As MusicFileItemModel = AddTrack(model, "/music/a.wav", 100)
@@ -97,17 +97,17 @@ Public Class MainFormTests
 
             ' Files are inserted before a selected track only; an effect row is no place to insert.
             SelectRow(form, first.EffectItem(0))
-            Assert.False(form.AddFolderItem.Enabled)
+            Assert.False(form.ImportInsertItem.Enabled)
             form.MoveDownButton.PerformClick()
             Assert.Equal({GetType(VolumeEffectModel), GetType(PauseEffectModel)}, first.EffectItem.Select(Function(e) e.GetType()).ToArray())
             Assert.False(form.MoveDownButton.Enabled)
 
             SelectRow(form, first.EffectItem(0))
-            Answering(DialogResult.OK, Sub() form.UndoButton.PerformClick())
+            Answering(DialogResult.OK, Sub() form.RemoveButton.PerformClick())
             Assert.IsType(Of PauseEffectModel)(first.EffectItem.Single())
 
             SelectRow(form, first)
-            Answering(DialogResult.OK, Sub() form.UndoButton.PerformClick())
+            Answering(DialogResult.OK, Sub() form.RemoveButton.PerformClick())
             Assert.Equal({"b", "c"}, model.PlaySequence.Select(Function(i) CType(i, MusicFileItemModel).GetArtistAndTitle()).ToArray())
             Assert.Equal(2, form.PlayListGrid.Rows.Count)
 

@@ -3,12 +3,12 @@ Public NotInheritable Class MusicImportForm
     ''' Playlist extensions. Files with these are expanded into their entries rather than
     ''' registered, and drops of them are accepted even if the settings do not list them.
     ''' </summary>
-    Private ReadOnly _Extention As String() = {".mot", ".avp"}
+    Private ReadOnly _PlaylistExtensions As String() = {".mot", ".avp"}
     ''' <summary>
     ''' Alternates the status text on each timer tick. Load sets it True, so the first tick after 8
     ''' s shows the drag-and-drop hint.
     ''' </summary>
-    Private _WorkTime As Boolean = False
+    Private _ShowSelectHint As Boolean = False
 
     Private _MusicReadControl As WinampController
     Public Sub New(ByVal MusicRead As WinampController)
@@ -19,7 +19,7 @@ Public NotInheritable Class MusicImportForm
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         _MusicReadControl = MusicRead
 
-        ' Cancel stays the result unless ExeChioces runs. SelectedFiles stays Nothing on cancel,
+        ' Cancel stays the result unless ExeChoices runs. SelectedFiles stays Nothing on cancel,
         ' so the caller adds nothing.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.SelectedFiles = Nothing
@@ -46,9 +46,9 @@ Public NotInheritable Class MusicImportForm
     End Property
     Private _SelectedFiles As List(Of MusicFileModel)
 
-    Private Sub AddMusicDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MusicImportForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' ファイル検索ダイアログの拡張子セット
-        _WorkTime = True
+        _ShowSelectHint = True
         FileOpenDialog.Filter = MusicExtFilterCreate()
 
         ' A non-null SelectedPaths set before showing means files were dropped on the caller. The
@@ -74,23 +74,23 @@ Public NotInheritable Class MusicImportForm
         AllFilter.Append("("c)
 
         For iCount = 0 To SettingsAccessor.GetSettings().MusicExtention.Count - 1
-            Dim ExtServer As String = SettingsAccessor.GetSettings().MusicExtention(iCount)
+            Dim Extension As String = SettingsAccessor.GetSettings().MusicExtention(iCount)
             If iCount > 0 Then
                 AllFilter.Append(";"c)
             End If
             AllFilter.Append("*"c)
-            AllFilter.Append(ExtServer)
+            AllFilter.Append(Extension)
         Next
 
         AllFilter.Append(")|")
 
         For iCount = 0 To SettingsAccessor.GetSettings().MusicExtention.Count - 1
-            Dim ExtServer As String = SettingsAccessor.GetSettings().MusicExtention(iCount)
+            Dim Extension As String = SettingsAccessor.GetSettings().MusicExtention(iCount)
             If iCount > 0 Then
                 AllFilter.Append(";"c)
             End If
             AllFilter.Append("*"c)
-            AllFilter.Append(ExtServer)
+            AllFilter.Append(Extension)
         Next
 
         AllFilter.Append("|全てのファイル|*.*")
@@ -104,8 +104,7 @@ Public NotInheritable Class MusicImportForm
 
     ''' <summary>ファイル検索を呼ぶ</summary>
     Private Sub OpenButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click, OpenButton.Click
-        Dim Ret = Me.FileOpenDialog.ShowDialog()
-        If Ret = Windows.Forms.DialogResult.OK Then
+        If Me.FileOpenDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             AddMusicFiles(Me.FileOpenDialog.FileNames)
             DataGridViewFileLoad()
         End If
@@ -114,22 +113,22 @@ Public NotInheritable Class MusicImportForm
     ''' <summary>解除ボタン</summary>
     Private Sub RemoveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveButton.Click, RemoveMenuItem.Click
         ' 親オブジェクト
-        Dim DataList As DataModel = DataModelStore.GetModel()
+        Dim Library As DataModel = DataModelStore.GetModel()
 
-        Dim SearchRows As IList(Of MusicFileModel) = New List(Of MusicFileModel)
+        Dim RemovedFiles As IList(Of MusicFileModel) = New List(Of MusicFileModel)
 
-        Dim SearchMusicItems As IList(Of MusicItemBase) = New List(Of MusicItemBase)
+        Dim AssignedItems As IList(Of MusicItemBase) = New List(Of MusicItemBase)
 
         ' 選択されているオブジェクトの検索
-        For Each Data As DataGridViewRow In Me.TrackGrid.SelectedRows
+        For Each Row As DataGridViewRow In Me.TrackGrid.SelectedRows
 
-            Dim GetGuid As String = Data.Cells(GuidColumn.Name).Value.ToString()
-            Dim ConvFile As MusicFileModel = DataList.MusicFile.Item(GetGuid)
-            SearchRows.Add(ConvFile)
+            Dim RowGuid As String = Row.Cells(GuidColumn.Name).Value.ToString()
+            Dim RowFile As MusicFileModel = Library.MusicFile.Item(RowGuid)
+            RemovedFiles.Add(RowFile)
 
             ' Every selected row scans the whole play sequence. Only MusicFileItemModel entries
             ' with the same guid are collected.
-            For Each ItemBase As MusicItemBase In DataList.PlaySequence
+            For Each ItemBase As MusicItemBase In Library.PlaySequence
 
                 If TypeOf ItemBase IsNot MusicFileItemModel Then
                     Continue For
@@ -137,23 +136,23 @@ Public NotInheritable Class MusicImportForm
 
                 Dim Item As MusicFileItemModel = CType(ItemBase, MusicFileItemModel)
 
-                If GetGuid.Equals(Item.MusicGuid) = False Then
+                If RowGuid.Equals(Item.MusicGuid) = False Then
                     Continue For
                 End If
 
-                SearchMusicItems.Add(ItemBase)
+                AssignedItems.Add(ItemBase)
             Next
 
         Next
 
         ' Declining aborts the whole removal, and nothing is removed. Queue entries go first, so
         ' none is left pointing at a removed file.
-        If SearchMusicItems.Count > 0 Then
+        If AssignedItems.Count > 0 Then
             '　曲の割り当てがあった場合に確認
             If MessageBox.Show("割り当てを削除してから解除します、よろしいですか？", "音楽の解除", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 '解除する場合事前に再生キューに入っている曲を解除する。
-                For Each Item As MusicItemBase In SearchMusicItems
-                    DataList.PlaySequence.Remove(Item)
+                For Each Item As MusicItemBase In AssignedItems
+                    Library.PlaySequence.Remove(Item)
                 Next
             Else
                 Exit Sub
@@ -161,8 +160,8 @@ Public NotInheritable Class MusicImportForm
         End If
 
         ' 解除
-        For Each File In SearchRows
-            DataList.MusicFile.Remove(File)
+        For Each File In RemovedFiles
+            Library.MusicFile.Remove(File)
         Next
 
         ' Shown even when no row was selected.
@@ -190,13 +189,13 @@ Public NotInheritable Class MusicImportForm
         If e.Data.GetDataPresent(DataFormats.FileDrop) = True Then
             ' One file with an unaccepted extension rejects the whole drop. Settings extensions
             ' are compared lowercased, so they must be stored in lower case with the dot.
-            Dim AddArray As String() =
+            Dim DroppedFiles As String() =
                 DirectCast(e.Data.GetData(DataFormats.FileDrop, False), String())
-            For Each AddFilePath As String In AddArray
+            For Each AddFilePath As String In DroppedFiles
                 '　拡張子チェック
-                Dim ExtServer = IO.Path.GetExtension(AddFilePath).ToLower()
-                If (SettingsAccessor.GetSettings().MusicExtention.Contains(ExtServer) = False) AndAlso
-                    (Not _Extention.Contains(ExtServer)) Then
+                Dim Extension = IO.Path.GetExtension(AddFilePath).ToLower()
+                If (SettingsAccessor.GetSettings().MusicExtention.Contains(Extension) = False) AndAlso
+                    (Not _PlaylistExtensions.Contains(Extension)) Then
                     e.Effect = DragDropEffects.None
                     Exit Sub
                 End If
@@ -212,26 +211,26 @@ Public NotInheritable Class MusicImportForm
     ''' <param name="addFile">追加するファイル名のリスト</param>
     Private Sub AddMusicFiles(ByVal addFile As String())
 
-        Dim AddArray As New List(Of String)
+        Dim FilePaths As New List(Of String)
 
         For Each AddFilePath As String In addFile
             Dim Ext = IO.Path.GetExtension(AddFilePath.ToLower())
 
-            If _Extention.Contains(Ext) Then
+            If _PlaylistExtensions.Contains(Ext) Then
                 ' Each entry is passed on as the path from GetPath(). Entries whose extension is
                 ' not in the settings are dropped later by AddMusicFilesConv.
-                Dim ConvFile As List(Of TrackInfo) = PlaylistReader.ReadPlaylist(AddFilePath)
+                Dim Entries As List(Of TrackInfo) = PlaylistReader.ReadPlaylist(AddFilePath)
 
-                For Each File In ConvFile
-                    AddArray.Add(File.GetPath())
+                For Each Entry In Entries
+                    FilePaths.Add(Entry.GetPath())
                 Next
             Else
-                AddArray.Add(AddFilePath)
+                FilePaths.Add(AddFilePath)
 
             End If
         Next
 
-        AddMusicFilesConv(AddArray.ToArray)
+        AddMusicFilesConv(FilePaths.ToArray)
     End Sub
 
     ''' <summary>ファイル名が追加されたとき</summary>
@@ -244,29 +243,28 @@ Public NotInheritable Class MusicImportForm
             Dim MusicFiles As IList(Of MusicFileModel) = DataModelStore.GetModel().MusicFile
 
             ' 複数のファイル情報を芋ずる式に追加
-            For Each FileAddFile As String In addFile
+            For Each AddFilePath As String In addFile
 
                 ' 拡張子をチェック
-                If SettingsAccessor.GetSettings().MusicExtention.Contains(IO.Path.GetExtension(FileAddFile).ToLower) = False Then
+                If SettingsAccessor.GetSettings().MusicExtention.Contains(IO.Path.GetExtension(AddFilePath).ToLower) = False Then
                     ' 許容されていない拡張子があればスルー
                     Continue For
                 End If
 
                 ' 検索で見つかった場合そこをスルーする。
-                If SearchFiles(MusicFiles, FileAddFile) Then
+                If SearchFiles(MusicFiles, AddFilePath) Then
                     ' Duplicates are matched by exact, case-sensitive path. Because each file is
                     ' added immediately, repeats within the same batch are also skipped.
                     Continue For
                 End If
                 '再生キューに追加
-                Dim NewGuid = Guid.NewGuid.ToString
                 ' May throw ProcessNotRunningException. Files added before the failure remain in
                 ' the model.
-                Dim MusicMeta As NamedValue = _MusicReadControl.QueryFileInfo(FileAddFile)
+                Dim MusicMeta As NamedValue = _MusicReadControl.QueryFileInfo(AddFilePath)
                 Dim NewFile As New MusicFileModel()
                 With NewFile
-                    .MusicGuid = NewGuid
-                    .FilePath = FileAddFile
+                    .MusicGuid = Guid.NewGuid.ToString
+                    .FilePath = AddFilePath
                     .ArtistAndTitle = MusicMeta.GetDescription()
                     ' Stored as the length shown through TimeFormatter.FormatSeconds.
                     .MusicLength = MusicMeta.GetLength()
@@ -300,39 +298,39 @@ Public NotInheritable Class MusicImportForm
         Dim MusicFiles As IList(Of MusicFileModel) = DataModelStore.GetModel().MusicFile
 
         For Each File In MusicFiles
-            Dim MakeVuew As Object() = {File.ArtistAndTitle, TimeFormatter.FormatSeconds(File.MusicLength), File.MusicGuid}
-            Me.TrackGrid.Rows.Add(MakeVuew)
+            Dim RowValues As Object() = {File.ArtistAndTitle, TimeFormatter.FormatSeconds(File.MusicLength), File.MusicGuid}
+            Me.TrackGrid.Rows.Add(RowValues)
         Next
 
     End Sub
 
     Private Sub ConfirmButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfirmMenuItem.Click, ConfirmButton.Click
         ' コマンドを呼ぶ
-        ExeChioces()
+        ExeChoices()
     End Sub
 
     ''' <summary>
     ''' Sets OK even with no rows selected. In that case SelectedFiles becomes an empty list, not
     ''' Nothing, and the caller sees a confirmed empty choice.
     ''' </summary>
-    Private Sub ExeChioces()
+    Private Sub ExeChoices()
         ' 親オブジェクト
         Me.DialogResult = Windows.Forms.DialogResult.OK
 
-        Dim DataList As DataModel = DataModelStore.GetModel()
+        Dim Library As DataModel = DataModelStore.GetModel()
 
-        Dim SearchRows As List(Of MusicFileModel) = New List(Of MusicFileModel)
+        Dim ChosenFiles As List(Of MusicFileModel) = New List(Of MusicFileModel)
 
         ' 選択されているものを羅列していく
         ' SelectedRows lists the last selected row first, so the rows are taken in the grid's order.
-        For Each Data As DataGridViewRow In Me.TrackGrid.SelectedRows.Cast(Of DataGridViewRow)().OrderBy(Function(r) r.Index)
+        For Each Row As DataGridViewRow In Me.TrackGrid.SelectedRows.Cast(Of DataGridViewRow)().OrderBy(Function(r) r.Index)
 
-            Dim GetGuid As String = Data.Cells(GuidColumn.Name).Value.ToString()
-            Dim ConvFile As MusicFileModel = DataList.MusicFile.Item(GetGuid)
-            SearchRows.Add(ConvFile)
+            Dim RowGuid As String = Row.Cells(GuidColumn.Name).Value.ToString()
+            Dim RowFile As MusicFileModel = Library.MusicFile.Item(RowGuid)
+            ChosenFiles.Add(RowFile)
 
         Next
-        Me.SelectedFiles = SearchRows
+        Me.SelectedFiles = ChosenFiles
         Me.Close()
 
     End Sub
@@ -341,13 +339,13 @@ Public NotInheritable Class MusicImportForm
     ''' Also fires for header cells, confirming whatever rows are currently selected.
     ''' </summary>
     Private Sub TrackGrid_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TrackGrid.CellDoubleClick
-        ExeChioces()
+        ExeChoices()
     End Sub
 
     ''' <summary>タイマーイベント</summary>
     Private Sub RefreshTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshTimer.Tick
-        _WorkTime = Not _WorkTime
-        If _WorkTime Then
+        _ShowSelectHint = Not _ShowSelectHint
+        If _ShowSelectHint Then
             StatusLabel.Text = "複数の候補がある場合は選択してください。またはドロップしてください。"
         Else
             StatusLabel.Text = "オブジェクトをドラッグ＆ドロップできます。"

@@ -45,12 +45,10 @@ Public NotInheritable Class EqualizerEffectForm
     ''' becomes 10.
     ''' </summary>
     Private Shared Function ConvertEqData(ByVal ed As Decimal) As Integer
-        Dim chr As Integer = Convert.ToInt32(ed) - 63
-        Dim data As Integer = chr * -1
-        Return data
+        Return (Convert.ToInt32(ed) - 63) * -1
     End Function
 
-    Private Sub CommitButton_Click(sender As System.Object, e As System.EventArgs) Handles OkButton.Click
+    Private Sub OkButton_Click(sender As System.Object, e As System.EventArgs) Handles OkButton.Click
 
         Dim em As EqualizerEffectModel = CType(Me._effectModel, EqualizerEffectModel)
         With em
@@ -84,12 +82,11 @@ Public NotInheritable Class EqualizerEffectForm
         Me.Close()
     End Sub
 
-    Private Sub PresetSelectButton_Click(sender As System.Object, e As System.EventArgs) Handles LoadPresetButton.Click
+    Private Sub LoadPresetButton_Click(sender As System.Object, e As System.EventArgs) Handles LoadPresetButton.Click
 
         ' With an empty preset list SelectedValue is Nothing, and there is nothing to load.
         If Me.PresetComboBox.SelectedValue Is Nothing Then Return
-        Dim select_value As String = Me.PresetComboBox.SelectedValue.ToString
-        Dim eqModel As EqualizerDataModel = EqualizerLoader.LoadEqualizerData(select_value)
+        Dim eqModel As EqualizerDataModel = EqualizerLoader.LoadEqualizerData(Me.PresetComboBox.SelectedValue.ToString)
         ' Preset values go onto the sliders without ConvertEqData, and the pre-amp slider is left
         ' unchanged.
         With eqModel
@@ -111,8 +108,8 @@ Public NotInheritable Class EqualizerEffectForm
     ''' Scroll is raised only by user input, so loading or applying a preset does not update the
     ''' status text.
     ''' </summary>
-    Private Sub TrackBar_ValueChanged(sender As System.Object, e As System.EventArgs) Handles Slider16K.Scroll, Slider14K.Scroll, Slider12K.Scroll, Slider6K.Scroll, Slider3K.Scroll, Slider1K.Scroll, Slider600.Scroll, Slider320.Scroll, Slider180.Scroll, Slider70.Scroll, SliderPreAmp.Scroll
-        Dim layout As New System.Text.StringBuilder
+    Private Sub Slider_Scroll(sender As System.Object, e As System.EventArgs) Handles Slider16K.Scroll, Slider14K.Scroll, Slider12K.Scroll, Slider6K.Scroll, Slider3K.Scroll, Slider1K.Scroll, Slider600.Scroll, Slider320.Scroll, Slider180.Scroll, Slider70.Scroll, SliderPreAmp.Scroll
+        Dim statusText As New System.Text.StringBuilder
         Dim tbar As TrackBar = CType(sender, TrackBar)
         ' 32 is the centre. The 31 steps above it span +12 and the 32 steps below span -12. For
         ' example, 63 gives +12.0, 0 gives -12.0, and 48 gives 16/31*12, which shows as +06.2.
@@ -124,38 +121,38 @@ Public NotInheritable Class EqualizerEffectForm
             retVal = Math.Round((trackVal / 32 * 12), 1, MidpointRounding.AwayFromZero)
         End If
         If tbar.Equals(Me.SliderPreAmp) Then
-            layout.Append("Pre")
+            statusText.Append("Pre")
         ElseIf tbar.Equals(Me.Slider70) Then
-            layout.Append("70")
+            statusText.Append("70")
         ElseIf tbar.Equals(Me.Slider180) Then
-            layout.Append("180")
+            statusText.Append("180")
         ElseIf tbar.Equals(Me.Slider320) Then
-            layout.Append("320")
+            statusText.Append("320")
         ElseIf tbar.Equals(Me.Slider600) Then
-            layout.Append("600")
+            statusText.Append("600")
         ElseIf tbar.Equals(Me.Slider1K) Then
-            layout.Append("1K")
+            statusText.Append("1K")
         ElseIf tbar.Equals(Me.Slider3K) Then
-            layout.Append("3K")
+            statusText.Append("3K")
         ElseIf tbar.Equals(Me.Slider6K) Then
-            layout.Append("6K")
+            statusText.Append("6K")
         ElseIf tbar.Equals(Me.Slider12K) Then
-            layout.Append("12K")
+            statusText.Append("12K")
         ElseIf tbar.Equals(Me.Slider14K) Then
-            layout.Append("14K")
+            statusText.Append("14K")
         ElseIf tbar.Equals(Me.Slider16K) Then
-            layout.Append("16K")
+            statusText.Append("16K")
         Else
-            layout.Append(" "c)
+            statusText.Append(" "c)
         End If
-        layout.Append(Format(retVal, "+00.0;-00.0"))
-        layout.Append(" "c)
+        statusText.Append(Format(retVal, "+00.0;-00.0"))
+        statusText.Append(" "c)
         If tbar.Equals(Me.SliderPreAmp) Then
-            layout.Append("dB")
+            statusText.Append("dB")
         Else
-            layout.Append("dB/oct")
+            statusText.Append("dB/oct")
         End If
-        Me.StatusLabel.Text = layout.ToString
+        Me.StatusLabel.Text = statusText.ToString
 
     End Sub
 End Class

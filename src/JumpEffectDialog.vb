@@ -9,7 +9,7 @@ Public NotInheritable Class JumpEffectDialog
         InitializeComponent()
     End Sub
 
-    Private Sub Form__Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub JumpEffectDialog_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim EFF = CType(Me._effectModel, JumpEffectModel)
         Dim musicLength As Integer = DataModelStore.GetModel().MusicFile(Me._musicFile.MusicGuid).MusicLength
 

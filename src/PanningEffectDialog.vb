@@ -13,7 +13,7 @@ Public NotInheritable Class PanningEffectDialog
     ''' <summary>
     ''' A set UniqId marks an edit; a new effect keeps the designer centre of 127.
     ''' </summary>
-    Private Sub Form__Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PanningEffectDialog_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim EFF = CType(Me._effectModel, PanningEffectModel)
 
         ' The stored Panning must lie in -127..127, because the track bar spans 0..254 and rejects

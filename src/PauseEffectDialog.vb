@@ -9,7 +9,7 @@ Public NotInheritable Class PauseEffectDialog
         InitializeComponent()
     End Sub
 
-    Private Sub Form__Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PauseEffectDialog_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim EFF = CType(Me._effectModel, PauseEffectModel)
 
         Me.StopLengthNumeric.Maximum = EFF.GetParent().GetMusicFileModel().MusicLength

@@ -12,7 +12,7 @@ Public NotInheritable Class VolumeEffectForm
 
     End Sub
 
-    Private Sub setup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VolumeEffectForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim EffectModel = CType(Me._effectModel, VolumeEffectModel)
 
         ' A missing UniqId marks a new effect, so the slider keeps its designer default of 128.

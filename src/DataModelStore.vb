@@ -91,39 +91,39 @@ Public NotInheritable Class DataModelStore
     ''' <remarks></remarks>
     Private Shared Function CreateData() As DataModel
 
-        Dim tmp_DataModel As DataModel = Nothing
+        Dim model As DataModel = Nothing
 
         ' A missing file is not an error: an empty model is built that keeps the same path, so a
         ' later save creates the file.
         If Not String.IsNullOrEmpty(DataModelStore.GetFilePath()) AndAlso File.Exists(DataModelStore.GetFilePath()) Then
             ' ファイルパスが設定されてる かつ 指定されたファイルが存在する
-            tmp_DataModel = InternalLoadDataXml(DataModelStore.GetFilePath())
+            model = InternalLoadDataXml(DataModelStore.GetFilePath())
 
             ' 保持しているファイルパスを設定
-            tmp_DataModel.FilePath = DataModelStore.GetFilePath()
+            model.FilePath = DataModelStore.GetFilePath()
 
             ' 新たな読み込みなので、保持データの作成順序は初期値
-            tmp_DataModel.MemorySeqNo = -1
+            model.MemorySeqNo = -1
 
         Else
-            tmp_DataModel = New DataModel()
+            model = New DataModel()
 
             ' 空の楽曲ファイルリストと再生順を作成する
-            tmp_DataModel.MusicFile = New MusicFileList()
-            tmp_DataModel.PlaySequence = New List(Of MusicItemBase)
+            model.MusicFile = New MusicFileList()
+            model.PlaySequence = New List(Of MusicItemBase)
 
-            tmp_DataModel.FilePath = DataModelStore.GetFilePath()
+            model.FilePath = DataModelStore.GetFilePath()
 
             ' 新たな読み込みなので、保持データの作成順序は初期値
-            tmp_DataModel.MemorySeqNo = -1
+            model.MemorySeqNo = -1
 
         End If
 
         ' 読み込み時の属性値を保持する
-        DataModelStore.LoadDataAttribute = PlaylistHasher.ComputeListHash(tmp_DataModel)
+        DataModelStore.LoadDataAttribute = PlaylistHasher.ComputeListHash(model)
 
         ' Every load path resets the baseline hash that IsModified compares against.
-        Return tmp_DataModel
+        Return model
 
     End Function
     ''' <summary>

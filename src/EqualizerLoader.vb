@@ -13,32 +13,32 @@ Public NotInheritable Class EqualizerLoader
     ''' <remarks></remarks>
     Public Shared Function GetEqualizerFiles() As List(Of EqualizerFileModel)
 
-        Dim processList As New List(Of EqualizerFileModel)
+        Dim equalizerFiles As New List(Of EqualizerFileModel)
 
         ' 保存先ディレクトリ
         Dim directoryPath As String = Path.Combine(Application.StartupPath, "Process")
 
         ' Only the top level of the Process folder next to the executable is scanned, and a
         ' missing folder gives an empty list.
-        If Not Directory.Exists(directoryPath) Then Return processList
+        If Not Directory.Exists(directoryPath) Then Return equalizerFiles
         Dim fileList As String() = Directory.GetFiles(directoryPath)
         For Each fileName As String In fileList
             ' The comparison is case-sensitive, so a file ending in ".XML" is not listed.
             If ".xml".Equals(Path.GetExtension(fileName)) Then
-                Dim temp As New EqualizerFileModel()
+                Dim equalizerFile As New EqualizerFileModel()
 
-                With temp
+                With equalizerFile
                     ' The title is the file name without its extension, so "Rock.xml" gives
                     ' "Rock".
                     .Title = Path.GetFileNameWithoutExtension(fileName)
                     .FilePath = fileName
                 End With
 
-                processList.Add(temp)
+                equalizerFiles.Add(equalizerFile)
             End If
         Next
 
-        Return processList
+        Return equalizerFiles
     End Function
 
     ''' <summary>

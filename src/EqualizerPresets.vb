@@ -3,17 +3,17 @@
 ''' </summary>
 Public NotInheritable Class EqualizerPresets
     Public Shared Function LoadRandomPreset(equalizer As WinampController) As String
-        Dim equalizerNameList = EqualizerLoader.GetEqualizerFiles()
+        Dim equalizerFiles = EqualizerLoader.GetEqualizerFiles()
         Dim data As EqualizerDataModel
-        Dim rndName As String
+        Dim presetPath As String
         ' A new Random is seeded from the clock, so calls made very close together can pick the
         ' same preset.
         Dim rnd As New Random()
 
         ' Next(Count) returns 0 to Count - 1. With no preset files nothing is sent.
-        If equalizerNameList.Count = 0 Then Return String.Empty
-        rndName = equalizerNameList((rnd.Next(equalizerNameList.Count))).FilePath
-        data = EqualizerLoader.LoadEqualizerData(rndName)
+        If equalizerFiles.Count = 0 Then Return String.Empty
+        presetPath = equalizerFiles(rnd.Next(equalizerFiles.Count)).FilePath
+        data = EqualizerLoader.LoadEqualizerData(presetPath)
 
         ' The ten bands go from 70 Hz up to 16 kHz, each taken from the matching field of the
         ' loaded preset.
@@ -29,7 +29,7 @@ Public NotInheritable Class EqualizerPresets
         equalizer.SetEqualizerBand(WinampController.EqualizerBand.eq16kHz, data.H16K)
         equalizer.SetEqualizerBand(WinampController.EqualizerBand.Gain, 1)
         ' Returns only the file name, e.g. eq\Live.dat gives Live.
-        Return IO.Path.GetFileNameWithoutExtension(rndName)
+        Return IO.Path.GetFileNameWithoutExtension(presetPath)
     End Function
     ''' <summary>
     ''' Sets all ten bands to the same value, 32, and Gain to 0.

@@ -88,8 +88,7 @@ Partial Public NotInheritable Class MainForm
 
     Private Sub SetPathLabel(ByVal color As Color, ByVal fontStyle As FontStyle, ByVal text As String)
         Me.PathLabel.ForeColor = color
-        Dim changeFont As New System.Drawing.Font(Me.PathLabel.Font, fontStyle)
-        Me.PathLabel.Font = changeFont
+        Me.PathLabel.Font = New System.Drawing.Font(Me.PathLabel.Font, fontStyle)
         Me.PathLabel.Text = text
     End Sub
 
@@ -104,8 +103,7 @@ Partial Public NotInheritable Class MainForm
     Private Sub UpdateActivationLabel()
         Select Case Me.activation.GetActivation()
             Case ActivationChecker.LicenseCheckResult.ILLEGAL_STATE
-                Dim changeFont As New System.Drawing.Font(Me.StatusTimeLabel.Font, FontStyle.Bold)
-                Me.StatusTimeLabel.Font = changeFont
+                Me.StatusTimeLabel.Font = New System.Drawing.Font(Me.StatusTimeLabel.Font, FontStyle.Bold)
                 Me.StatusTimeLabel.Image = LocalizedResources.GetBitmap06()
                 Me.StatusTimeLabel.Text = Me.activation.GetStatusMessage()
                 Me.StatusTimeLabel.ForeColor = System.Drawing.Color.Red
@@ -927,8 +925,7 @@ Partial Public NotInheritable Class MainForm
 
     Private Sub RunTool_Click(sender As Object, e As EventArgs) Handles OptionsRunToolItem.Click
         Try
-            Dim commandFileDir As String = Application.StartupPath
-            Dim commandFile As String = Path.Combine(commandFileDir, StringResolver.ResolveString(-45389361))
+            Dim commandFile As String = Path.Combine(Application.StartupPath, StringResolver.ResolveString(-45389361))
             Process.Start(commandFile)
         Catch ex As Exception
             MessageBox.Show(StringResolver.ResolveString(-45389347), StringResolver.ResolveString(-45386850), MessageBoxButtons.OK, MessageBoxIcon.Error)

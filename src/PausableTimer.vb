@@ -16,8 +16,7 @@ Public NotInheritable Class PausableTimer
     ''' reuses these same values.
     ''' </summary>
     Public Sub New(ByVal period As Integer, ByVal interval As Integer)
-        Dim callback As TimerCallback = AddressOf EventHandlerTimer
-        timer = New System.Threading.Timer(callback, Nothing, period, interval)
+        timer = New System.Threading.Timer(New TimerCallback(AddressOf EventHandlerTimer), Nothing, period, interval)
         Me._mscInterval = interval
         Me._mscPeriod = period
     End Sub
@@ -30,8 +29,7 @@ Public NotInheritable Class PausableTimer
     ''' </summary>
     Public Sub [Stop]()
         ' An infinite first delay halts the timer without disposing it, so Start can run it again.
-        Dim f As TimeSpan = New TimeSpan(-1)
-        timer.Change(Threading.Timeout.InfiniteTimeSpan, f)
+        timer.Change(Threading.Timeout.InfiniteTimeSpan, New TimeSpan(-1))
     End Sub
 
     ''' <summary>

@@ -19,7 +19,7 @@ Public NotInheritable Class PlaylistHasher
                 sb.Append(b.ToString("x2"))
             Next
         Finally
-            CType(md5obj, IDisposable).Dispose()
+            md5obj.Dispose()
         End Try
 
         Return sb.ToString()
@@ -29,9 +29,8 @@ Public NotInheritable Class PlaylistHasher
         ' An item counted equal by ProjectData's own equality is stored once, so an item in both
         ' collections adds its data only once.
         Dim dataList As New System.Collections.Generic.HashSet(Of ProjectData)
-        For Each i In data.PlaySequence
-            Dim f As ProjectData = i
-            dataList.Add(f)
+        For Each i As ProjectData In data.PlaySequence
+            dataList.Add(i)
         Next
         For Each i As ProjectData In data.MusicFile
             dataList.Add(i)
@@ -49,9 +48,8 @@ Public NotInheritable Class PlaylistHasher
         ' This List keeps duplicates and order, so repeating or reordering an item changes this
         ' hash.
         Dim dataList As New System.Collections.Generic.List(Of ProjectData)
-        For Each i In data.PlaySequence
-            Dim f As ProjectData = i
-            dataList.Add(f)
+        For Each i As ProjectData In data.PlaySequence
+            dataList.Add(i)
         Next
         For Each i As ProjectData In data.MusicFile
             dataList.Add(i)

@@ -71,7 +71,7 @@ Partial Class AboutBox
         'LogoPicture
         '
         Me.LogoPicture.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LogoPicture.Image = LocalizedResources.GetBitmap24()
+        Me.LogoPicture.Image = My.Resources.GetBitmap24()
         Me.LogoPicture.Location = New System.Drawing.Point(3, 3)
         Me.LogoPicture.Name = "LogoPictureBox"
         Me.LayoutPanel.SetRowSpan(Me.LogoPicture, 6)

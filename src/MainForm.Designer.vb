@@ -134,21 +134,21 @@ Partial Class MainForm
         '
         'FileNewItem
         '
-        Me.FileNewItem.Image = LocalizedResources.GetBitmap11()
+        Me.FileNewItem.Image = My.Resources.GetBitmap11()
         Me.FileNewItem.Name = StringResolver.ResolveString(-45384736)
         Me.FileNewItem.Size = New System.Drawing.Size(201, 22)
         Me.FileNewItem.Text = StringResolver.ResolveString(-45384714)
         '
         'FileSaveItem
         '
-        Me.FileSaveItem.Image = LocalizedResources.GetBitmap18()
+        Me.FileSaveItem.Image = My.Resources.GetBitmap18()
         Me.FileSaveItem.Name = StringResolver.ResolveString(-45384695)
         Me.FileSaveItem.Size = New System.Drawing.Size(201, 22)
         Me.FileSaveItem.Text = StringResolver.ResolveString(-45384676)
         '
         'FileOpenItem
         '
-        Me.FileOpenItem.Image = LocalizedResources.GetBitmap13()
+        Me.FileOpenItem.Image = My.Resources.GetBitmap13()
         Me.FileOpenItem.Name = StringResolver.ResolveString(-45384647)
         Me.FileOpenItem.Size = New System.Drawing.Size(201, 22)
         Me.FileOpenItem.Text = StringResolver.ResolveString(-45384628)
@@ -190,21 +190,21 @@ Partial Class MainForm
         '
         'ToolsPlayItem
         '
-        Me.ToolsPlayItem.Image = LocalizedResources.GetBitmap15()
+        Me.ToolsPlayItem.Image = My.Resources.GetBitmap15()
         Me.ToolsPlayItem.Name = StringResolver.ResolveString(-45384373)
         Me.ToolsPlayItem.Size = New System.Drawing.Size(216, 22)
         Me.ToolsPlayItem.Text = StringResolver.ResolveString(-45384359)
         '
         'ToolsPauseItem
         '
-        Me.ToolsPauseItem.Image = LocalizedResources.GetBitmap14()
+        Me.ToolsPauseItem.Image = My.Resources.GetBitmap14()
         Me.ToolsPauseItem.Name = StringResolver.ResolveString(-45384336)
         Me.ToolsPauseItem.Size = New System.Drawing.Size(216, 22)
         Me.ToolsPauseItem.Text = StringResolver.ResolveString(-45384320)
         '
         'ToolsStopItem
         '
-        Me.ToolsStopItem.Image = LocalizedResources.GetBitmap21()
+        Me.ToolsStopItem.Image = My.Resources.GetBitmap21()
         Me.ToolsStopItem.Name = StringResolver.ResolveString(-45384293)
         Me.ToolsStopItem.Size = New System.Drawing.Size(216, 22)
         Me.ToolsStopItem.Text = StringResolver.ResolveString(-45384274)
@@ -273,7 +273,7 @@ Partial Class MainForm
         '
         'OptionsDocumentItem
         '
-        Me.OptionsDocumentItem.Image = LocalizedResources.GetBitmap08()
+        Me.OptionsDocumentItem.Image = My.Resources.GetBitmap08()
         Me.OptionsDocumentItem.Name = StringResolver.ResolveString(-45383821)
         Me.OptionsDocumentItem.Size = New System.Drawing.Size(178, 22)
         Me.OptionsDocumentItem.Text = StringResolver.ResolveString(-45383802)
@@ -303,7 +303,7 @@ Partial Class MainForm
         'ToolButtonNew
         '
         Me.ToolButtonNew.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonNew.Image = LocalizedResources.GetBitmap11()
+        Me.ToolButtonNew.Image = My.Resources.GetBitmap11()
         Me.ToolButtonNew.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolButtonNew.Name = StringResolver.ResolveString(-45391848)
         Me.ToolButtonNew.Size = New System.Drawing.Size(23, 22)
@@ -313,7 +313,7 @@ Partial Class MainForm
         'ToolButtonOpen
         '
         Me.ToolButtonOpen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonOpen.Image = LocalizedResources.GetBitmap13()
+        Me.ToolButtonOpen.Image = My.Resources.GetBitmap13()
         Me.ToolButtonOpen.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolButtonOpen.Name = StringResolver.ResolveString(-45391773)
         Me.ToolButtonOpen.Size = New System.Drawing.Size(23, 22)
@@ -323,7 +323,7 @@ Partial Class MainForm
         'ToolButtonSave
         '
         Me.ToolButtonSave.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonSave.Image = LocalizedResources.GetBitmap18()
+        Me.ToolButtonSave.Image = My.Resources.GetBitmap18()
         Me.ToolButtonSave.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolButtonSave.Name = StringResolver.ResolveString(-45391709)
         Me.ToolButtonSave.Size = New System.Drawing.Size(23, 22)
@@ -338,7 +338,7 @@ Partial Class MainForm
         'ToolButtonPlay
         '
         Me.ToolButtonPlay.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonPlay.Image = LocalizedResources.GetBitmap15()
+        Me.ToolButtonPlay.Image = My.Resources.GetBitmap15()
         Me.ToolButtonPlay.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolButtonPlay.Name = StringResolver.ResolveString(-45391642)
         Me.ToolButtonPlay.Size = New System.Drawing.Size(23, 22)
@@ -348,7 +348,7 @@ Partial Class MainForm
         'ToolButtonPause
         '
         Me.ToolButtonPause.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonPause.Image = LocalizedResources.GetBitmap14()
+        Me.ToolButtonPause.Image = My.Resources.GetBitmap14()
         Me.ToolButtonPause.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolButtonPause.Name = StringResolver.ResolveString(-45391599)
         Me.ToolButtonPause.Size = New System.Drawing.Size(23, 22)
@@ -358,7 +358,7 @@ Partial Class MainForm
         'ToolButtonStop
         '
         Me.ToolButtonStop.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonStop.Image = LocalizedResources.GetBitmap21()
+        Me.ToolButtonStop.Image = My.Resources.GetBitmap21()
         Me.ToolButtonStop.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolButtonStop.Name = StringResolver.ResolveString(-45391511)
         Me.ToolButtonStop.Size = New System.Drawing.Size(23, 22)
@@ -374,7 +374,7 @@ Partial Class MainForm
         '
         Me.ImportSplitButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
         Me.ImportSplitButton.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportAppendItem, Me.ImportInsertItem})
-        Me.ImportSplitButton.Image = LocalizedResources.GetBitmap10()
+        Me.ImportSplitButton.Image = My.Resources.GetBitmap10()
         Me.ImportSplitButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ImportSplitButton.Name = StringResolver.ResolveString(-45391415)
         Me.ImportSplitButton.Size = New System.Drawing.Size(32, 22)
@@ -397,7 +397,7 @@ Partial Class MainForm
         '
         Me.AddSplitButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
         Me.AddSplitButton.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddPauseItem, Me.AddJumpItem, Me.AddVolumeItem, Me.AddPanningItem, Me.AddEqualizerItem})
-        Me.AddSplitButton.Image = LocalizedResources.GetBitmap04()
+        Me.AddSplitButton.Image = My.Resources.GetBitmap04()
         Me.AddSplitButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.AddSplitButton.Name = StringResolver.ResolveString(-45391287)
         Me.AddSplitButton.Size = New System.Drawing.Size(32, 22)
@@ -437,7 +437,7 @@ Partial Class MainForm
         'RemoveButton
         '
         Me.RemoveButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.RemoveButton.Image = LocalizedResources.GetBitmap01()
+        Me.RemoveButton.Image = My.Resources.GetBitmap01()
         Me.RemoveButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.RemoveButton.Name = StringResolver.ResolveString(-45391128)
         Me.RemoveButton.Size = New System.Drawing.Size(23, 22)
@@ -452,7 +452,7 @@ Partial Class MainForm
         'MoveUpButton
         '
         Me.MoveUpButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.MoveUpButton.Image = LocalizedResources.GetBitmap22()
+        Me.MoveUpButton.Image = My.Resources.GetBitmap22()
         Me.MoveUpButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.MoveUpButton.Name = StringResolver.ResolveString(-45391022)
         Me.MoveUpButton.Size = New System.Drawing.Size(23, 22)
@@ -462,7 +462,7 @@ Partial Class MainForm
         'MoveDownButton
         '
         Me.MoveDownButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.MoveDownButton.Image = LocalizedResources.GetBitmap02()
+        Me.MoveDownButton.Image = My.Resources.GetBitmap02()
         Me.MoveDownButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.MoveDownButton.Name = StringResolver.ResolveString(-45390957)
         Me.MoveDownButton.Size = New System.Drawing.Size(23, 22)
@@ -477,7 +477,7 @@ Partial Class MainForm
         'ToolButtonDocument
         '
         Me.ToolButtonDocument.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButtonDocument.Image = LocalizedResources.GetBitmap08()
+        Me.ToolButtonDocument.Image = My.Resources.GetBitmap08()
         Me.ToolButtonDocument.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolButtonDocument.Name = StringResolver.ResolveString(-45390868)
         Me.ToolButtonDocument.Size = New System.Drawing.Size(23, 22)

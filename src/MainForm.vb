@@ -36,7 +36,7 @@ Partial Public NotInheritable Class MainForm
 
 #Region "フォームイベント"
     Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Icon = LocalizedResources.GetAppIcon()
+        Me.Icon = My.Resources.GetAppIcon()
         Me.Text = StringResolver.ResolveString(-45389853)
         ' Starting in the stopped state makes UpdateControls enable play and disable pause and
         ' stop.
@@ -104,19 +104,19 @@ Partial Public NotInheritable Class MainForm
         Select Case Me.activation.GetActivation()
             Case ActivationChecker.LicenseCheckResult.ILLEGAL_STATE
                 Me.StatusTimeLabel.Font = New System.Drawing.Font(Me.StatusTimeLabel.Font, FontStyle.Bold)
-                Me.StatusTimeLabel.Image = LocalizedResources.GetBitmap06()
+                Me.StatusTimeLabel.Image = My.Resources.GetBitmap06()
                 Me.StatusTimeLabel.Text = Me.activation.GetStatusMessage()
                 Me.StatusTimeLabel.ForeColor = System.Drawing.Color.Red
             Case ActivationChecker.LicenseCheckResult.NO_ERROR
-                Me.StatusTimeLabel.Image = LocalizedResources.GetBitmap12()
+                Me.StatusTimeLabel.Image = My.Resources.GetBitmap12()
                 Me.StatusTimeLabel.Text = Me.activation.GetStatusMessage()
                 Me.StatusTimeLabel.ForeColor = System.Drawing.SystemColors.ControlText
             Case ActivationChecker.LicenseCheckResult.NO_LICENSE
-                Me.StatusTimeLabel.Image = LocalizedResources.GetBitmap07()
+                Me.StatusTimeLabel.Image = My.Resources.GetBitmap07()
                 Me.StatusTimeLabel.Text = Me.activation.GetStatusMessage()
                 Me.StatusTimeLabel.ForeColor = System.Drawing.SystemColors.ControlText
             Case Else
-                Me.StatusTimeLabel.Image = LocalizedResources.GetBitmap23()
+                Me.StatusTimeLabel.Image = My.Resources.GetBitmap23()
                 Me.StatusTimeLabel.Text = Me.activation.GetStatusMessage()
                 Me.StatusTimeLabel.ForeColor = System.Drawing.SystemColors.ControlText
         End Select
@@ -273,7 +273,7 @@ Partial Public NotInheritable Class MainForm
                 ' relies on this when it swaps two keys and re-sorts.
                 musicItem.SortKey = i + 1
                 Me.PlayListGrid.Rows.Add(New Object() {
-                    LocalizedResources.GetBitmap20(),
+                    My.Resources.GetBitmap20(),
                     musicItem.SortKey,
                     musicItem.GetArtistAndTitle(),
                     StringResolver.ResolveString(-45389491),
@@ -296,7 +296,7 @@ Partial Public NotInheritable Class MainForm
                     ' the same role for effect moves.
                     effect.UniqSortKey = j + 1
                     Me.PlayListGrid.Rows.Add(New Object() {
-                        LocalizedResources.GetBitmap20(),
+                        My.Resources.GetBitmap20(),
                         StringResolver.ResolveString(-45389491),
                         StringResolver.ResolveString(-45389491),
                         TimeFormatter.FormatMillisecondsShort(effect.EffectPosition),
@@ -548,7 +548,7 @@ Partial Public NotInheritable Class MainForm
 
                             Me.Invoke(updateRow, New Object() {Me.currentMusic.ReleationRow.Index})
                             ResetExecImages()
-                            Me.currentMusic.ReleationRow.Cells(StringResolver.ResolveString(-45390090)).Value = LocalizedResources.GetBitmap16()
+                            Me.currentMusic.ReleationRow.Cells(StringResolver.ResolveString(-45390090)).Value = My.Resources.GetBitmap16()
                         ElseIf Me.RepeatPlayItem.Checked Then
                             ' Clearing currentMusic makes the next tick take the new-track branch
                             ' again. This is how repeat play keeps going.
@@ -580,9 +580,9 @@ Partial Public NotInheritable Class MainForm
                             ' not blocked.
                             If Not Me.RandomEqualizerItem.Checked OrElse Not TypeOf Me.currentEffect Is EqualizerEffectModel Then
                                 Me.Invoke(updateRow, New Object() {Me.currentEffect.ReleationRow.Index})
-                                Me.currentEffect.ReleationRow.Cells(StringResolver.ResolveString(-45390090)).Value = LocalizedResources.GetBitmap05()
+                                Me.currentEffect.ReleationRow.Cells(StringResolver.ResolveString(-45390090)).Value = My.Resources.GetBitmap05()
                                 Me.currentEffect.Execute(Me.controller)
-                                Me.currentEffect.ReleationRow.Cells(StringResolver.ResolveString(-45390090)).Value = LocalizedResources.GetBitmap03()
+                                Me.currentEffect.ReleationRow.Cells(StringResolver.ResolveString(-45390090)).Value = My.Resources.GetBitmap03()
                             End If
 
                             If Me.currentMusic.CanGetNextEffectModel() Then
@@ -750,8 +750,8 @@ Partial Public NotInheritable Class MainForm
     '実行結果の画像を初期化する
     Private Sub ResetExecImages()
         For Each row As DataGridViewRow In Me.PlayListGrid.Rows
-            If Not row.Cells(StringResolver.ResolveString(-45390090)).Value.Equals(LocalizedResources.GetBitmap20()) Then
-                row.Cells(StringResolver.ResolveString(-45390090)).Value = LocalizedResources.GetBitmap20()
+            If Not row.Cells(StringResolver.ResolveString(-45390090)).Value.Equals(My.Resources.GetBitmap20()) Then
+                row.Cells(StringResolver.ResolveString(-45390090)).Value = My.Resources.GetBitmap20()
             End If
         Next
     End Sub

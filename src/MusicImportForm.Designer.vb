@@ -118,7 +118,7 @@ Partial Class MusicImportForm
         'OpenButton
         '
         Me.OpenButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.OpenButton.Image = LocalizedResources.GetBitmap17()
+        Me.OpenButton.Image = My.Resources.GetBitmap17()
         Me.OpenButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.OpenButton.Name = "ToolStripButton1"
         Me.OpenButton.Size = New System.Drawing.Size(23, 22)
@@ -128,7 +128,7 @@ Partial Class MusicImportForm
         'RemoveButton
         '
         Me.RemoveButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.RemoveButton.Image = LocalizedResources.GetBitmap09()
+        Me.RemoveButton.Image = My.Resources.GetBitmap09()
         Me.RemoveButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.RemoveButton.Name = "ToolStripButton2"
         Me.RemoveButton.Size = New System.Drawing.Size(23, 22)
@@ -138,7 +138,7 @@ Partial Class MusicImportForm
         'ConfirmButton
         '
         Me.ConfirmButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ConfirmButton.Image = LocalizedResources.GetBitmap19()
+        Me.ConfirmButton.Image = My.Resources.GetBitmap19()
         Me.ConfirmButton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ConfirmButton.Name = "ToolStripButton3"
         Me.ConfirmButton.Size = New System.Drawing.Size(23, 22)

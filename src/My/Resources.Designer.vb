@@ -1,10 +1,12 @@
+Namespace My.Resources
+
 '''<summary>
 '''  ローカライズされた文字列などを検索するための、厳密に型指定されたリソース クラスです。
 '''</summary>
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
  Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
  Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
-Friend Module LocalizedResources
+Friend Module Resources
 
     Private resourceMan As Global.System.Resources.ResourceManager
 
@@ -15,7 +17,7 @@ Friend Module LocalizedResources
     '''</summary>
     Friend Function GetResourceManager() As Global.System.Resources.ResourceManager
         If Object.ReferenceEquals(resourceMan, Nothing) Then
-            Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("SpecialController.Resources", GetType(LocalizedResources).Assembly)
+            Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("SpecialController.Resources", GetType(Resources).Assembly)
             resourceMan = temp
         End If
         Return resourceMan
@@ -233,3 +235,4 @@ Friend Module LocalizedResources
         Return CType(obj,System.Drawing.Bitmap)
     End Function
 End Module
+End Namespace

@@ -52,15 +52,15 @@ Partial Public NotInheritable Class NativeMethods
     End Function
 
     ''' <summary>
-    ''' Written into the player's memory and passed by address with command 291. Buffer points at a
-    ''' remote result area, and the player fills Value.
+    ''' Written into the player's memory and passed by address with command 291. Title points at a
+    ''' remote result area, and the player fills MusicLength.
     ''' </summary>
-    Public Structure CopyDataStruct
-        Public Id As IntPtr
+    Public Structure BasicFileInfo
+        Public FileName As IntPtr
         Public Flags As Integer
-        Public Value As Integer
-        Public Buffer As IntPtr
-        Public Length As Integer
+        Public MusicLength As Integer
+        Public Title As IntPtr
+        Public TitleLength As Integer
     End Structure
 
     Public Structure CommandMessage

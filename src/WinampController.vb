@@ -192,7 +192,7 @@ Partial Public NotInheritable Class WinampController
         Dim Info As New NamedValue()
         Info.SetName(FileName)
         ProcessHandle = Me._WinampProcess.GetHandle()
-        Dim FileInfo As NativeMethods.CopyDataStruct
+        Dim FileInfo As NativeMethods.BasicFileInfo
         Dim StructSize As UInteger
         ' Code page 932 byte count plus one for the terminator, so "abc" needs 4. The copy below
         ' uses the system ANSI code page, so sizes match only when that is 932.
@@ -201,11 +201,11 @@ Partial Public NotInheritable Class WinampController
             Dim NamePointer As IntPtr = Marshal.StringToHGlobalAnsi(FileName)
             NativeMethods.WriteProcessMemory(ProcessHandle, NameMemory.Address(), NamePointer, NameSize, Nothing)
             Using ResultMemory As New RemoteMemory(ProcessHandle, 255)
-                FileInfo = New NativeMethods.CopyDataStruct()
-                FileInfo.Id = NameMemory.Address()
+                FileInfo = New NativeMethods.BasicFileInfo()
+                FileInfo.FileName = NameMemory.Address()
                 FileInfo.Flags = 0
-                FileInfo.Buffer = ResultMemory.Address()
-                FileInfo.Length = 255
+                FileInfo.Title = ResultMemory.Address()
+                FileInfo.TitleLength = 255
                 StructSize = CUInt(Marshal.SizeOf(FileInfo))
                 Using StructMemory As New RemoteMemory(ProcessHandle, StructSize)
                     StructPointer = Marshal.AllocHGlobal(CInt(StructSize))
@@ -216,14 +216,14 @@ Partial Public NotInheritable Class WinampController
                                               1024UI,
                                               StructMemory.Address(),
                                               291)
-                    ' The player writes Value back into its copy of the struct, so the struct is
+                    ' The player writes MusicLength back into its copy of the struct, so the struct is
                     ' read again from the player's memory.
                     NativeMethods.ReadProcessMemory(ProcessHandle, StructMemory.Address(), StructPointer, Marshal.SizeOf(FileInfo), Nothing)
-                    FileInfo = CType(Marshal.PtrToStructure(StructPointer, FileInfo.GetType()), NativeMethods.CopyDataStruct)
-                    Info.SetLength(FileInfo.Value)
+                    FileInfo = CType(Marshal.PtrToStructure(StructPointer, FileInfo.GetType()), NativeMethods.BasicFileInfo)
+                    Info.SetLength(FileInfo.MusicLength)
                     Dim Buffer As New Text.StringBuilder(255)
                     ' Reads up to 255 bytes from the result area the struct points at.
-                    NativeMethods.ReadProcessMemory(ProcessHandle, FileInfo.Buffer, Buffer, 255, Nothing)
+                    NativeMethods.ReadProcessMemory(ProcessHandle, FileInfo.Title, Buffer, 255, Nothing)
                     Info.SetDescription(Buffer.ToString())
                     ' Local buffers are freed inside each Using, before the remote blocks are
                     ' released.

@@ -125,7 +125,7 @@ static int64_t user_command(int64_t command, int64_t arg)
         return 1;
     case 211: return arg >= 0 && arg < count ? (int64_t)(intptr_t)list[arg].title : 0;
     case 291: {
-        /* wParam is the address of NativeMethods.CopyDataStruct in this process */
+        /* wParam is the address of NativeMethods.BasicFileInfo in this process */
         char *info = (char *)(intptr_t)arg, *file, *buffer, *title;
         int32_t length, seconds;
         memcpy(&file, info, sizeof file);

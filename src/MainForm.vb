@@ -526,7 +526,7 @@ Partial Public NotInheritable Class MainForm
                 Else
                     Me.controller.ResumeIfPaused()
                     ' A new track is started when nothing is playing yet, or when the player
-                    ' reports the current track's index with a count of -1. Any other status means
+                    ' reports the current track's index with a position of -1. Any other status means
                     ' the current track is still running.
                     If Me.currentMusic Is Nothing OrElse (status.GetIndex() = Me.currentMusic.GetMusicFileModel().Track AndAlso status.GetPosition() = -1) Then
                         Me.tickCount = 0

@@ -792,14 +792,19 @@ Partial Public NotInheritable Class MainForm
     End Sub
 
     Private Sub ImportMusicFiles_Click(sender As Object, e As EventArgs) Handles ContextMenuInsert.Click, ContextMenuAppend.Click, ImportAppendItem.Click, ImportInsertItem.Click, ToolsAppendItem.Click, ToolsInsertItem.Click
+        Dim selected As PlayListItemBaseModel = GetSelectedItem()
         Using importForm As New MusicImportForm(Me.controller)
             If importForm.ShowDialog(Me) = DialogResult.OK Then
+                ' The dialog can remove the selected entry. The list is then rebuilt before the
+                ' insert reads its selection: it selects its first row, or with no row left the
+                ' insert appends.
+                If Not DataModelStore.GetModel().PlaySequence.Contains(selected) Then Me.RefreshPlayList()
                 Dim menuItem As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
                 ' These items insert the chosen files at the selected position. All other senders
                 ' append to the end of the playlist.
                 If menuItem.Name.Equals(Me.ContextMenuInsert.Name) OrElse menuItem.Name.Equals(Me.ImportInsertItem.Name) _
                     OrElse menuItem.Name.Equals(Me.ToolsInsertItem.Name) Then
-                    AddMusicFiles(importForm.SelectedFiles, False)
+                    AddMusicFiles(importForm.SelectedFiles, Me.PlayListGrid.SelectedRows.Count = 0)
                 Else
                     AddMusicFiles(importForm.SelectedFiles, True)
                 End If

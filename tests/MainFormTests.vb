@@ -78,6 +78,27 @@ Public Class MainFormTests
         End Try
     End Sub
 
+    ''' <summary>Chooses the insert item; in its import dialog removes the files on the given rows, answering Yes, then confirms the chosen row.</summary>
+    Private Shared Sub InsertRemovingInDialog(form As MainForm, removedRows As Integer(), chosenRow As Integer)
+        Using timer As New Timer() With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       Dim import As MusicImportForm = Application.OpenForms.OfType(Of MusicImportForm)().FirstOrDefault()
+                                       If import Is Nothing OrElse Not import.Visible Then Return
+                                       timer.Stop()
+                                       import.TrackGrid.ClearSelection()
+                                       For Each row As Integer In removedRows
+                                           import.TrackGrid.Rows(row).Selected = True
+                                       Next
+                                       Answering(DialogResult.Yes, Sub() import.RemoveButton.PerformClick())
+                                       import.TrackGrid.ClearSelection()
+                                       import.TrackGrid.Rows(chosenRow).Selected = True
+                                       import.ConfirmButton.PerformClick()
+                                   End Sub
+            timer.Start()
+            form.ImportInsertItem.PerformClick()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RowsMoveAndAreRemovedWithinTheirTrack()
         Dim model As DataModel = NewLibrary()
@@ -114,6 +135,21 @@ Public Class MainFormTests
             SelectRow(form, model.PlaySequence(1))
             Run(form, "AddMusicFiles", model.MusicFile.Take(2).ToList(), False)
             Assert.Equal({"b", "a", "b", "c"}, model.PlaySequence.Select(Function(i) CType(i, MusicFileItemModel).GetArtistAndTitle()).ToArray())
+
+            ' In the insert's import dialog, removing another file's entries leaves the insert before
+            ' the selected track; removing the selected track's file inserts before the first row
+            ' left, or appends when none is left.
+            model.PlaySequence.Remove(AddTrack(model, "/music/d.wav", 100))
+            model.PlaySequence.Remove(AddTrack(model, "/music/e.wav", 100))
+            SelectRow(form, model.PlaySequence(3))
+            InsertRemovingInDialog(form, {0}, 2)
+            Assert.Equal({"b", "b", "d", "c"}, model.PlaySequence.Select(Function(i) CType(i, MusicFileItemModel).GetArtistAndTitle()).ToArray())
+            SelectRow(form, model.PlaySequence(2))
+            InsertRemovingInDialog(form, {2}, 1)
+            Assert.Equal({"c", "b", "b", "c"}, model.PlaySequence.Select(Function(i) CType(i, MusicFileItemModel).GetArtistAndTitle()).ToArray())
+            SelectRow(form, model.PlaySequence(0))
+            InsertRemovingInDialog(form, {0, 1}, 0)
+            Assert.Equal({"e"}, model.PlaySequence.Select(Function(i) CType(i, MusicFileItemModel).GetArtistAndTitle()).ToArray())
         Finally
             CloseWindow(form)
         End Try
